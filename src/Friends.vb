@@ -76,4 +76,51 @@ Module Friends
     Friend TagName As String, ControllerType As String, HardRev As Integer, SoftRev As Integer, CalDate As String
     Friend GenType As String, GenHardRev As Integer, GenSoftRev As Integer, GenMode As Byte, dp As Byte, nm As Byte
 #End Region
+    ' Bit masks of the settings and status packets (shared/protocol.md, "Bits").
+    Friend Enum COpts
+        ESDenable = &H1
+        CelciusEnable = &H2
+        Charger24Volts = &H4
+    End Enum
+
+    ' StatusSetpointRest takes bit &H2, which no other use of ChargerStatus takes.
+    Friend Enum CStats
+        StatusCharging = &H1
+        StatusSetpointRest = &H2
+        StatusChargerDisabled = &H8
+        StatusRetry = &H10
+    End Enum
+
+    ' Bit N of Alarm1Enable and Alarm2Enable.
+    Friend Enum AlEnB
+        AlEnBit0 = &H1
+        AlEnBit1 = &H2
+        AlEnBit2 = &H4
+        AlEnBit3 = &H8
+        AlEnBit4 = &H10
+        AlEnBit5 = &H20
+        AlEnBit6 = &H40
+        AlEnBit7 = &H80
+        AlEnBit8 = &H100
+        AlEnBit9 = &H200
+        AlEnBit10 = &H400
+        AlEnBit11 = &H800
+    End Enum
+
+    ' Bits of AlarmState, in the same layout as the alarm enables.
+    Friend Enum Alarms
+        AlarmESD = &H1
+        AlarmHighBat = &H2
+        Alarm4SWDisabled = &H2
+        AlarmService = &H4
+        AlarmLowBat = &H8
+        Alarm4NoValveSignal = &H10
+        Alarm4Temperature = &H20
+        Alarm4RPM = &H40
+        AlarmSerial = &H80
+        AlarmCharger = &H100
+        Alarm4RetryTimes = &H200
+        Alarm4ChargeCurrent = &H400
+        Alarm4GeneratorVolts = &H800
+    End Enum
 End Module
