@@ -50,6 +50,7 @@ Partial Class frmPorts
         '
         'tmrRecvPoll
         '
+        Me.tmrRecvPoll.Enabled = True
         Me.tmrRecvPoll.Interval = 50
         '
         'cmdCancel
