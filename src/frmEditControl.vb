@@ -204,6 +204,7 @@ Public Class frmEditControl
         frmMain.tmrReceive.Enabled = False
         Seq = 0
         FloatToBytes(0)
+        LoadDefaultGains()
         frmSA.lblStatus.Text = "Restoring default control parameters..."
         frmSA.tmrSave.Enabled = True
         frmSA.ShowDialog()
