@@ -28,7 +28,7 @@ Public Class frmSetClock
         TransBuffer(1) = 9      'message length
         ' The "%" makes each letter a custom specifier; a bare "M", "d" or "y" would be a standard
         ' date pattern.
-        TransBuffer(2) = Bin2BCD(CByte(Val(Format(saveTime, "%M"))))     'Minutes
+        TransBuffer(2) = Bin2BCD(CByte(Val(Format(saveTime, "%m"))))     'Minutes
         TransBuffer(3) = Bin2BCD(CByte(Val(Format(saveTime, "%d"))))     'Day 
         TransBuffer(4) = Bin2BCD(CByte(Val(Format(saveTime, "%y"))))     'Year
         If chkFormat.Checked = True Then
@@ -44,7 +44,7 @@ Public Class frmSetClock
             End If
         End If
         TransBuffer(5) = CByte(H)                                                   'Hours
-        TransBuffer(6) = Bin2BCD(CByte(Val(Format(saveTime, "%m"))))                'Month
+        TransBuffer(6) = Bin2BCD(CByte(Val(Format(saveTime, "%M"))))                'Month
         TransBuffer(7) = Bin2BCD(CByte(Val(Format(saveTime, "%s"))))                'Seconds
         TransBuffer(8) = 0
         frmMain.tmrPoll.Enabled = False                                             'disable polling

@@ -12,7 +12,8 @@
 Imports System.IO
 
 Module Controller
-    Private Port As Stream
+    ' Read and written through separate streams, so that Mono's read buffer never goes out again.
+    Private PortIn As Stream, PortOut As Stream
 
     ' ID
     Private Tag As String = "DB CHARGER 1"
@@ -62,15 +63,16 @@ Module Controller
                     RetryUntil = DateTime.Now.AddSeconds(TableLong(81))
             End Select
         Next
-        Port = New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+        PortIn = New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
+        PortOut = New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
         LogEvent(1)
         Do
             Dim packet As Byte() = ReadPacket()
             If packet Is Nothing Then Exit Do
             Console.WriteLine("rx " & String.Join(",", packet))
             Dim reply As Byte() = Answer(packet)
-            Port.Write(reply, 0, reply.Length)
-            Port.Flush()
+            PortOut.Write(reply, 0, reply.Length)
+            PortOut.Flush()
         Loop
     End Sub
 
@@ -86,7 +88,7 @@ Module Controller
 
     Private Function ReadBytes(ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Boolean
         While count > 0
-            Dim n As Integer = Port.Read(buffer, offset, count)
+            Dim n As Integer = PortIn.Read(buffer, offset, count)
             If n <= 0 Then Return False
             offset += n : count -= n
         End While
@@ -121,7 +123,11 @@ Module Controller
             Case 73 : Return Frame(73, EventRecord(p(2) + p(3) * 256))
             Case 81 : Return Frame(81, RetryStatus())
             Case 61, 67 To 72, 74 To 80
-                Apply(p)
+                Try
+                    Apply(p)
+                Catch ex As ArgumentOutOfRangeException
+                    Return Frame(&H11, New Byte() {})                                 ' value out of range
+                End Try
                 Return Frame(p(0), New Byte() {})
             Case Else : Return Frame(&H10, New Byte() {})                             ' unknown command
         End Select

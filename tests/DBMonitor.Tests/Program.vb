@@ -12,8 +12,11 @@ Public Module Program
     Friend UiForm As Form
     Friend ReadOnly PortName As String = If(Environment.GetEnvironmentVariable("DBMON_PORT"), "/dev/ttyUSB8")
     ' The folder of settings.ini and the controller's end of the pair; tests/run ends what runs there.
-    Private ReadOnly Folder As String = If(Environment.GetEnvironmentVariable("DBMON_TEST_DIR"), Path.GetTempPath())
-    Private Device As Process, DeviceEnd As FileStream
+    Friend ReadOnly Folder As String = If(Environment.GetEnvironmentVariable("DBMON_TEST_DIR"), Path.GetTempPath())
+    ' The controller's end of the pair, held open so that the pair outlives a stopped controller;
+    ' tests that answer in the controller's place use it.
+    Friend ControllerEnd As FileStream
+    Private Device As Process
     Private DeviceArgs As String
     ' What the controller printed: one line per packet it received.
     Private ReadOnly Received As New List(Of String)
@@ -41,7 +44,13 @@ Public Module Program
     Friend Sub WaitFor(ByVal condition As Func(Of Boolean), ByVal what As String, Optional ByVal seconds As Integer = 15)
         Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
         While Not OnUi(condition)
-            If DateTime.Now > until Then Throw New TimeoutException("Waited for " & what)
+            If DateTime.Now > until Then
+                Process.Start("import", "-window root ""/tmp/fail-" & what.Replace(" ", "_") & ".png""").WaitForExit()
+                SyncLock Received
+                    File.WriteAllLines("/tmp/fail-" & what.Replace(" ", "_") & ".txt", Received.Skip(Math.Max(0, Received.Count - 40)).Concat(New String() {OnUi(Function() "Seq=" & Seq & " tmrRead=" & Forms.frmEvents.tmrRead.Enabled & " poll=" & Forms.frmMain.tmrPoll.Enabled & " ds=" & DataStatus & " ev=" & Forms.frmEvents.Visible)}))
+                End SyncLock
+                Throw New TimeoutException("Waited for " & what)
+            End If
             Thread.Sleep(100)
         End While
     End Sub
@@ -55,14 +64,7 @@ Public Module Program
             Directory.CreateDirectory(Folder)
             File.WriteAllText(Path.Combine(Folder, "settings.ini"), PortName & vbLf)
             Directory.SetCurrentDirectory(Folder)
-            Dim deviceName As String = Path.Combine(Folder, "controller.pty")
-            Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & PortName & " pty,raw,echo=0,link=" & deviceName) With {.UseShellExecute = False})
-            Dim until As DateTime = DateTime.Now.AddSeconds(10)
-            While Not (File.Exists(PortName) And File.Exists(deviceName)) And DateTime.Now < until
-                Thread.Sleep(100)
-            End While
-            ' Held open so that the pair outlives a controller that is stopped.
-            DeviceEnd = New FileStream(deviceName, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+            ControllerEnd = StartPair(PortName, Path.Combine(Folder, "controller.pty"))
             StartController(controllerArgs)
             Dim ready As New ManualResetEvent(False)
             Dim ui As New Thread(Sub()
@@ -74,32 +76,55 @@ Public Module Program
             ui.IsBackground = True
             ui.Start()
             ready.WaitOne()
-            UiForm = OnUiThreadMain()
-        ElseIf String.Join(" ", controllerArgs) <> DeviceArgs Then
+            UiForm = Application.OpenForms.Cast(Of Form)().First(Function(f) f.Name = "frmMain")
+        Else
+            ' The last exchange ends before the next begins.
+            WaitFor(Function() Not Forms.frmSA.Visible, "the last exchange")
+            ' A box that a failed test left open would hold up every test after it.
+            For Each box As Form In OnUi(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" And f.Visible).ToList())
+                OnUi(Sub() box.Controls.OfType(Of Button)().Last().PerformClick())
+            Next
+        End If
+        If DeviceArgs Is Nothing OrElse String.Join(" ", controllerArgs) <> DeviceArgs Then
+            ' Polling stops first, so that no poll goes unanswered meanwhile.
+            OnUi(Sub() Forms.frmMain.tmrPoll.Enabled = False)
+            Thread.Sleep(700)
             StopController()
             StartController(controllerArgs)
         End If
         OnUi(Sub() If Not Forms.frmMain.tmrPoll.Enabled Then Forms.frmMain.mnuConnect.PerformClick())
-        WaitFor(Function() Forms.frmMain.lblActiveConfiguration.Text.StartsWith("ONLINE") And
-                           Forms.frmMain.tabDPC.Visible, "online")
+        ' A controller just started answers once it has read a poll.
+        WaitForController(62)
+        WaitFor(Function() Forms.frmMain.lblActiveConfiguration.Text.StartsWith("ONLINE") And Forms.frmMain.tabDPC.Visible, "online")
     End Sub
 
-    Private Function OnUiThreadMain() As Form
-        For Each f As Form In Application.OpenForms
-            If f.Name = "frmMain" Then Return f
-        Next
-        Throw New InvalidOperationException("no main window")
+    ''' <summary>Starts the controller again, so that it holds its starting state.</summary>
+    Friend Sub FreshController()
+        DeviceArgs = Nothing
+        StartProgram()
+    End Sub
+
+    ''' <summary>Links a pty pair at the two names and returns the controller's end.</summary>
+    Friend Function StartPair(ByVal port As String, ByVal deviceName As String) As FileStream
+        Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & port & " pty,raw,echo=0,link=" & deviceName) With {.UseShellExecute = False})
+        Dim until As DateTime = DateTime.Now.AddSeconds(10)
+        While Not (File.Exists(port) And File.Exists(deviceName)) And DateTime.Now < until
+            Thread.Sleep(100)
+        End While
+        Return New FileStream(deviceName, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
     End Function
 
-    Friend Sub StartController(ByVal args As String())
+    Friend Function StartController(ByVal args As String(), Optional ByVal deviceName As String = Nothing) As Process
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Controller.exe")
+        Dim info As New ProcessStartInfo("mono", """" & exe & """ """ & If(deviceName, Path.Combine(Folder, "controller.pty")) & """ " & String.Join(" ", args)) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim started As Process = Process.Start(info)
+        If deviceName IsNot Nothing Then Return started
         DeviceArgs = String.Join(" ", args)
         SyncLock Received
             Received.Clear()
         End SyncLock
-        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Controller.exe")
-        Dim info As New ProcessStartInfo("mono", """" & exe & """ """ & Path.Combine(Folder, "controller.pty") & """ " & DeviceArgs) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}
-        Device = Process.Start(info)
+        Device = started
         AddHandler Device.OutputDataReceived, Sub(s, e)
                                                   If e.Data Is Nothing Then Return
                                                   SyncLock Received
@@ -107,7 +132,8 @@ Public Module Program
                                                   End SyncLock
                                               End Sub
         Device.BeginOutputReadLine()
-    End Sub
+        Return Device
+    End Function
 
     Friend Sub StopController()
         If Device IsNot Nothing AndAlso Not Device.HasExited Then
@@ -125,6 +151,14 @@ Public Module Program
         End SyncLock
     End Function
 
+    Friend Sub WaitForController(ByVal ParamArray bytes As Integer())
+        Dim until As DateTime = DateTime.Now.AddSeconds(15)
+        While Not ControllerGot(bytes)
+            If DateTime.Now > until Then Throw New TimeoutException("The controller did not get " & String.Join(",", bytes))
+            Thread.Sleep(100)
+        End While
+    End Sub
+
     ''' <summary>
     ''' Waits for a message box of the program, returns its text and answers it with the button
     ''' whose caption is given.
@@ -140,5 +174,41 @@ Public Module Program
                         box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
                         Return text
                     End Function)
+    End Function
+
+    ''' <summary>Shows a form from its menu item and activates it, as a user's click on it does.</summary>
+    Friend Sub Open(ByVal item As Func(Of ToolStripMenuItem), ByVal form As Func(Of Form))
+        Post(Sub() item().PerformClick())
+        WaitFor(Function() form().Visible, "the window")
+        OnUi(Sub() form().Activate())
+    End Sub
+
+    ''' <summary>Unlocks the advanced tools as a user does: A, D, T on Test > Charger's Close.</summary>
+    Friend Sub Unlock()
+        If OnUi(Function() AdvancedMode <> 0) Then Return
+        Open(Function() Forms.frmMain.mnuTestCharger, Function() Forms.frmTestCharger)
+        Post(Sub()
+                 For Each key As Char In "ADT"
+                     Raise(Forms.frmTestCharger.cmdClose, "OnKeyPress", New KeyPressEventArgs(key))
+                 Next
+             End Sub)
+        Assert.Contains("OK to Enable", AnswerBox("OK"))
+        AnswerBox("OK")
+        OnUi(Sub() Forms.frmTestCharger.cmdClose.PerformClick())
+    End Sub
+
+    ''' <summary>Raises a control's event the way a user's click or key does.</summary>
+    Friend Sub Raise(ByVal control As Object, ByVal method As String, ByVal e As EventArgs)
+        Dim m As MethodInfo = control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing)
+        m.Invoke(control, New Object() {e})
+    End Sub
+
+    Friend Sub ClickLink(ByVal link As LinkLabel)
+        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+    End Sub
+
+    ''' <summary>The colour in the middle of an alarm enable image: black when checked.</summary>
+    Friend Function IsChecked(ByVal label As Label) As Boolean
+        Return CType(label.Image, Bitmap).GetPixel(2, 2).ToArgb() = Color.Black.ToArgb()
     End Function
 End Module
