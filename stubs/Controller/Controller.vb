@@ -52,6 +52,10 @@ Module Controller
     Private ReadOnly EventLog As New Dictionary(Of Integer, Byte())
     Private Pointer As Integer = 10, TotalEvents As Integer, NewEvents As Integer
 
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Function tcflush(ByVal fd As Integer, ByVal queue As Integer) As Integer
+    End Function
+
     Sub Main(ByVal args() As String)
         For i As Integer = 1 To args.Length - 1
             Select Case args(i)
@@ -64,6 +68,8 @@ Module Controller
             End Select
         Next
         PortIn = New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
+        ' Like a device that powers up, it does not see what was sent while it was off.
+        tcflush(CType(PortIn, FileStream).SafeFileHandle.DangerousGetHandle().ToInt32(), 0)
         PortOut = New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
         LogEvent(1)
         Do

@@ -11,8 +11,9 @@ Public Class ErrorPathTests
         StartProgram()
         ' The test answers in the controller's place, once the last poll is done.
         OnUi(Sub() Forms.frmMain.tmrPoll.Enabled = False)
-        Threading.Thread.Sleep(1000)
+        Threading.Thread.Sleep(700)
         StopController()
+        Dim answers As New FileStream(Path.Combine(Folder, "controller.pty"), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
         Dim overlong(121) As Byte
         overlong(0) = 62 : overlong(1) = 200
         Dim cases As New Dictionary(Of Byte(), Integer) From {
@@ -27,32 +28,30 @@ Public Class ErrorPathTests
             Dim request(2) As Byte
             ControllerEnd.Read(request, 0, 3)
             Assert.Equal(New Byte() {62, 2, 254}, request)
-            ControllerEnd.Write(reply.Key, 0, reply.Key.Length)
-            ControllerEnd.Flush()
+            answers.Write(reply.Key, 0, reply.Key.Length)
+            answers.Flush()
             WaitFor(Function() DataStatus = reply.Value, "status " & reply.Value)
         Next
+        answers.Close()
         StartProgram()
     End Sub
 
     <Fact>
     Public Sub WriteToSilentControllerReportsError()
         StartProgram()
+        OnUi(Sub() Forms.frmMain.tmrPoll.Enabled = False)
+        Threading.Thread.Sleep(700)
         StopController()
-        Open(Function() Forms.frmMain.mnuSetupTagName, Function() Forms.frmTagName)
-        Post(Sub()
-                 Forms.frmTagName.txtTagName.Text = "NOBODY HOME"
-                 Forms.frmTagName.cmdSave.Enabled = True
-                 Forms.frmTagName.cmdSave.PerformClick()
-             End Sub)
+        Open(Function() Forms.frmMain.mnuTestAlarms, Function() Forms.frmTestAlarms)
+        Post(Sub() Raise(Forms.frmTestAlarms.chkAlarm1, "OnClick", EventArgs.Empty))
         Assert.Contains("Unable to communicate", AnswerBox("Cancel"))
         StartController(New String() {})
-        Threading.Thread.Sleep(1500)
-        Assert.Equal("Error saving new Tag Name.", AnswerBox("OK"))
-        Assert.True(OnUi(Function() Forms.frmTagName.Visible))
-        Post(Sub() Forms.frmTagName.cmdCancel.PerformClick())
-        AnswerBox("OK")
+        Assert.Equal("Error setting the alarm outputs.", AnswerBox("OK"))
+        ' The output the controller did not confirm shows as released.
+        WaitFor(Function() Not Forms.frmTestAlarms.chkAlarm1.Checked, "output 1 released")
+        OnUi(Sub() Forms.frmTestAlarms.cmdClose.PerformClick())
         StartProgram()
-        Assert.NotEqual("NOBODY HOME", OnUi(Function() Forms.frmMain.lblTag.Text))
+        Assert.False(ControllerGot(72), "the controller got the packets sent while it was off")
     End Sub
 
     <Fact>

@@ -200,14 +200,15 @@ Public Class JobTests
         AnswerBox("OK")
         WaitForController(80, 2)
         WaitFor(Function() Forms.frmMain.lblRunTime.Text = "0:00:00", "no run time")
-        OnUi(Sub() Forms.frmSetupServiceReminder.cmdCancel.PerformClick())
+        Post(Sub() Forms.frmSetupServiceReminder.cmdCancel.PerformClick())
+        AnswerBox("OK")
     End Sub
 
     <Fact>
     Public Sub Job13_TagName()
         StartProgram()
         Open(Function() Forms.frmMain.mnuSetupTagName, Function() Forms.frmTagName)
-        WaitFor(Function() Forms.frmTagName.txtTagName.Text = Forms.frmMain.lblTag.Text, "the tag in the box")
+        WaitFor(Function() Forms.frmTagName.txtTagName.Text = TagName, "the tag in the box")
         Post(Sub()
                  Forms.frmTagName.txtTagName.Text = "PUMP STATION 4"
                  Forms.frmTagName.cmdSave.Enabled = True
@@ -257,12 +258,12 @@ Public Class JobTests
         Post(Sub() Forms.frmCalGenCurrent.cmdZero.PerformClick())
         WaitForController(75, 7, &H49)
         Post(Sub()
+                 Forms.frmCalGenCurrent.tabCalCurrent.SelectedTab = Forms.frmCalGenCurrent.tabSpan
                  Forms.frmCalGenCurrent.txtMeasured.Text = "1.5"
                  Forms.frmCalGenCurrent.cmdSpan.Enabled = True
                  Forms.frmCalGenCurrent.cmdSpan.PerformClick()
              End Sub)
         WaitForController(75, 7, &H4A, 127, 64, 0, 0)
-        WaitFor(Function() Not Forms.frmSA.Visible, "the end of the exchange")
         OnUi(Sub() Forms.frmCalGenCurrent.cmdCancel.PerformClick())
     End Sub
 
@@ -286,7 +287,6 @@ Public Class JobTests
         Open(Function() Forms.frmMain.mnuTestAlarms, Function() Forms.frmTestAlarms)
         Post(Sub() Raise(Forms.frmTestAlarms.chkAlarm2, "OnClick", EventArgs.Empty))
         WaitForController(72, 3, 2)
-        WaitFor(Function() Not Forms.frmSA.Visible, "the end of the exchange")
         Post(Sub() Forms.frmTestAlarms.cmdClose.PerformClick())
         WaitForController(72, 3, 0)
         WaitFor(Function() Not Forms.frmTestAlarms.Visible, "the window to close")

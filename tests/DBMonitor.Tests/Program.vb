@@ -44,13 +44,7 @@ Public Module Program
     Friend Sub WaitFor(ByVal condition As Func(Of Boolean), ByVal what As String, Optional ByVal seconds As Integer = 15)
         Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
         While Not OnUi(condition)
-            If DateTime.Now > until Then
-                Process.Start("import", "-window root ""/tmp/fail-" & what.Replace(" ", "_") & ".png""").WaitForExit()
-                SyncLock Received
-                    File.WriteAllLines("/tmp/fail-" & what.Replace(" ", "_") & ".txt", Received.Skip(Math.Max(0, Received.Count - 40)).Concat(New String() {OnUi(Function() "Seq=" & Seq & " tmrRead=" & Forms.frmEvents.tmrRead.Enabled & " poll=" & Forms.frmMain.tmrPoll.Enabled & " ds=" & DataStatus & " ev=" & Forms.frmEvents.Visible)}))
-                End SyncLock
-                Throw New TimeoutException("Waited for " & what)
-            End If
+            If DateTime.Now > until Then Throw New TimeoutException("Waited for " & what)
             Thread.Sleep(100)
         End While
     End Sub
@@ -84,6 +78,12 @@ Public Module Program
             For Each box As Form In OnUi(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" And f.Visible).ToList())
                 OnUi(Sub() box.Controls.OfType(Of Button)().Last().PerformClick())
             Next
+            ' Mono leaves the windows disabled after an error box that follows the exchange dialog.
+            OnUi(Sub()
+                     For Each f As Form In Application.OpenForms
+                         f.Enabled = True
+                     Next
+                 End Sub)
         End If
         If DeviceArgs Is Nothing OrElse String.Join(" ", controllerArgs) <> DeviceArgs Then
             ' Polling stops first, so that no poll goes unanswered meanwhile.
@@ -157,6 +157,7 @@ Public Module Program
             If DateTime.Now > until Then Throw New TimeoutException("The controller did not get " & String.Join(",", bytes))
             Thread.Sleep(100)
         End While
+        WaitFor(Function() Not Forms.frmSA.Visible, "the end of the exchange")
     End Sub
 
     ''' <summary>
@@ -164,15 +165,15 @@ Public Module Program
     ''' whose caption is given.
     ''' </summary>
     Friend Function AnswerBox(ByVal button As String) As String
-        Dim box As Form = Nothing
+        Dim box As Form = Nothing, answer As Button = Nothing
         WaitFor(Function()
                     box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" And f.Visible)
-                    Return box IsNot Nothing
-                End Function, "a message box")
+                    If box IsNot Nothing Then answer = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = button)
+                    Return answer IsNot Nothing
+                End Function, "a message box with " & button)
         Return OnUi(Function()
-                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                        box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-                        Return text
+                        answer.PerformClick()
+                        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                     End Function)
     End Function
 
@@ -181,6 +182,7 @@ Public Module Program
         Post(Sub() item().PerformClick())
         WaitFor(Function() form().Visible, "the window")
         OnUi(Sub() form().Activate())
+        WaitFor(Function() System.Windows.Forms.Form.ActiveForm Is form(), "the window to be active")
     End Sub
 
     ''' <summary>Unlocks the advanced tools as a user does: A, D, T on Test > Charger's Close.</summary>
