@@ -14,14 +14,15 @@ Public Class frmTestAlarms
         frmSA.lblStatus.Text = "Setting Alarm Outputs..."
         frmSA.tmrSave.Enabled = True
         frmSA.ShowDialog()
-        frmMain.tmrPoll.Enabled = True
         If Seq <> 60 Then
             Beep()
             i = MsgBox("Error setting the alarm outputs.", _
                     MsgBoxStyle.OkOnly Or MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxSetForeground, _
                     "Test Error")
+            frmMain.tmrPoll.Enabled = True
             Return False
         End If
+        frmMain.tmrPoll.Enabled = True
         Return True
     End Function
 

@@ -45,7 +45,9 @@ Public Class ErrorPathTests
         Open(Function() Forms.frmMain.mnuTestAlarms, Function() Forms.frmTestAlarms)
         Post(Sub() Raise(Forms.frmTestAlarms.chkAlarm1, "OnClick", EventArgs.Empty))
         Assert.Contains("Unable to communicate", AnswerBox("Cancel"))
+        ' Back before the error box is answered and polling resumes.
         StartController(New String() {})
+        Threading.Thread.Sleep(1500)
         Assert.Equal("Error setting the alarm outputs.", AnswerBox("OK"))
         ' The output the controller did not confirm shows as released.
         WaitFor(Function() Not Forms.frmTestAlarms.chkAlarm1.Checked, "output 1 released")
@@ -58,21 +60,13 @@ Public Class ErrorPathTests
     Public Sub EntriesOutOfRangeAreRefused()
         StartProgram()
         Open(Function() Forms.frmMain.mnuCalGenVolts, Function() Forms.frmCalGenVolts)
-        Post(Sub()
-                 Forms.frmCalGenVolts.txtMeasured.Text = "9.5"
-                 Forms.frmCalGenVolts.cmdSave.Enabled = True
-                 Forms.frmCalGenVolts.cmdSave.PerformClick()
-             End Sub)
+        TypeAndClick(Function() Forms.frmCalGenVolts.txtMeasured, "9.5", Function() Forms.frmCalGenVolts.cmdSave)
         Assert.Contains("between 10 and 30 volts", AnswerBox("OK"))
         Assert.True(OnUi(Function() Forms.frmCalGenVolts.Visible And Forms.frmMain.tmrPoll.Enabled))
         OnUi(Sub() Forms.frmCalGenVolts.Hide())
 
         Open(Function() Forms.frmMain.mnuSetupServiceReminder, Function() Forms.frmSetupServiceReminder)
-        Post(Sub()
-                 Forms.frmSetupServiceReminder.txtServiceInterval.Text = "1193047"
-                 Forms.frmSetupServiceReminder.cmdSave.Enabled = True
-                 Forms.frmSetupServiceReminder.cmdSave.PerformClick()
-             End Sub)
+        TypeAndClick(Function() Forms.frmSetupServiceReminder.txtServiceInterval, "1193047", Function() Forms.frmSetupServiceReminder.cmdSave)
         Assert.Contains("out of range", AnswerBox("OK"))
         Assert.True(OnUi(Function() Forms.frmSetupServiceReminder.Visible And Forms.frmMain.tmrPoll.Enabled))
         OnUi(Sub() Forms.frmSetupServiceReminder.Hide())

@@ -189,11 +189,7 @@ Public Class JobTests
     Public Sub Job12_ServiceReminder()
         StartProgram()
         Open(Function() Forms.frmMain.mnuSetupServiceReminder, Function() Forms.frmSetupServiceReminder)
-        Post(Sub()
-                 Forms.frmSetupServiceReminder.txtServiceInterval.Text = "100"
-                 Forms.frmSetupServiceReminder.cmdSave.Enabled = True
-                 Forms.frmSetupServiceReminder.cmdSave.PerformClick()
-             End Sub)
+        TypeAndClick(Function() Forms.frmSetupServiceReminder.txtServiceInterval, "100", Function() Forms.frmSetupServiceReminder.cmdSave)
         WaitFor(Function() Forms.frmMain.lblServiceDue.Text = "100 hours", "the new interval")
         Open(Function() Forms.frmMain.mnuSetupServiceReminder, Function() Forms.frmSetupServiceReminder)
         Post(Sub() ClickLink(Forms.frmSetupServiceReminder.cmdResetTotal))
@@ -209,11 +205,7 @@ Public Class JobTests
         StartProgram()
         Open(Function() Forms.frmMain.mnuSetupTagName, Function() Forms.frmTagName)
         WaitFor(Function() Forms.frmTagName.txtTagName.Text = TagName, "the tag in the box")
-        Post(Sub()
-                 Forms.frmTagName.txtTagName.Text = "PUMP STATION 4"
-                 Forms.frmTagName.cmdSave.Enabled = True
-                 Forms.frmTagName.cmdSave.PerformClick()
-             End Sub)
+        TypeAndClick(Function() Forms.frmTagName.txtTagName, "PUMP STATION 4", Function() Forms.frmTagName.cmdSave)
         WaitFor(Function() Forms.frmMain.lblTag.Text = "PUMP STATION 4", "the new tag on the I.D. tab")
         Assert.False(OnUi(Function() Forms.frmTagName.Visible))
     End Sub
@@ -224,11 +216,7 @@ Public Class JobTests
         For Each volts As String In New String() {"13.20", "12.60"}
             Open(Function() Forms.frmMain.mnuCalBatVolts, Function() Forms.frmCalBattery)
             WaitFor(Function() Forms.frmCalBattery.txtMeasured.Text = Forms.frmMain.lblBatVolts.Text, "the reading in the box")
-            Post(Sub()
-                     Forms.frmCalBattery.txtMeasured.Text = volts
-                     Forms.frmCalBattery.cmdSave.Enabled = True
-                     Forms.frmCalBattery.cmdSave.PerformClick()
-                 End Sub)
+            TypeAndClick(Function() Forms.frmCalBattery.txtMeasured, volts, Function() Forms.frmCalBattery.cmdSave)
             WaitFor(Function() Forms.frmMain.lblBatVolts.Text = volts, "the calibrated reading " & volts)
         Next
     End Sub
@@ -237,11 +225,7 @@ Public Class JobTests
     Public Sub Job15_BatteryTemperatureCalibration()
         StartProgram()
         Open(Function() Forms.frmMain.mnuCalBatTemp, Function() Forms.frmCalTemperature)
-        Post(Sub()
-                 Forms.frmCalTemperature.txtMeasured.Text = "80"
-                 Forms.frmCalTemperature.cmdSave.Enabled = True
-                 Forms.frmCalTemperature.cmdSave.PerformClick()
-             End Sub)
+        TypeAndClick(Function() Forms.frmCalTemperature.txtMeasured, "80", Function() Forms.frmCalTemperature.cmdSave)
         WaitFor(Function() Forms.frmCalDate.Visible, "the calibration date")
         OnUi(Sub()
                  Forms.frmCalDate.dateCalDate.Value = New DateTime(2026, 11, 3)
@@ -257,12 +241,8 @@ Public Class JobTests
         Open(Function() Forms.frmMain.mnuCalGeneratorCurrent, Function() Forms.frmCalGenCurrent)
         Post(Sub() Forms.frmCalGenCurrent.cmdZero.PerformClick())
         WaitForController(75, 7, &H49)
-        Post(Sub()
-                 Forms.frmCalGenCurrent.tabCalCurrent.SelectedTab = Forms.frmCalGenCurrent.tabSpan
-                 Forms.frmCalGenCurrent.txtMeasured.Text = "1.5"
-                 Forms.frmCalGenCurrent.cmdSpan.Enabled = True
-                 Forms.frmCalGenCurrent.cmdSpan.PerformClick()
-             End Sub)
+        OnUi(Sub() Forms.frmCalGenCurrent.tabCalCurrent.SelectedTab = Forms.frmCalGenCurrent.tabSpan)
+        TypeAndClick(Function() Forms.frmCalGenCurrent.txtMeasured, "1.5", Function() Forms.frmCalGenCurrent.cmdSpan)
         WaitForController(75, 7, &H4A, 127, 64, 0, 0)
         OnUi(Sub() Forms.frmCalGenCurrent.cmdCancel.PerformClick())
     End Sub
@@ -271,11 +251,7 @@ Public Class JobTests
     Public Sub Job17_GeneratorVoltsCalibration()
         StartProgram()
         Open(Function() Forms.frmMain.mnuCalGenVolts, Function() Forms.frmCalGenVolts)
-        Post(Sub()
-                 Forms.frmCalGenVolts.txtMeasured.Text = "15"
-                 Forms.frmCalGenVolts.cmdSave.Enabled = True
-                 Forms.frmCalGenVolts.cmdSave.PerformClick()
-             End Sub)
+        TypeAndClick(Function() Forms.frmCalGenVolts.txtMeasured, "15", Function() Forms.frmCalGenVolts.cmdSave)
         ' 15000 mV as the controller's float: exponent 13, mantissa 1.8310546875.
         WaitForController(75, 7, 75, 140, 106, 96, 0)
         WaitFor(Function() Not Forms.frmCalGenVolts.Visible, "the window to close")
@@ -348,12 +324,8 @@ Public Class JobTests
         Post(Sub() Forms.frmMain.mnuEditControl.PerformClick())
         AnswerBox("OK")
         WaitFor(Function() Forms.frmEditControl.Visible, "the control window")
-        Post(Sub()
-                 Forms.frmEditControl.cmdPgain.PerformClick()
-                 Forms.frmEditControl.txtNewValue.Text = "5"
-                 Forms.frmEditControl.cmdSave.Enabled = True
-                 Forms.frmEditControl.cmdSave.PerformClick()
-             End Sub)
+        OnUi(Sub() Forms.frmEditControl.cmdPgain.PerformClick())
+        TypeAndClick(Function() Forms.frmEditControl.txtNewValue, "5", Function() Forms.frmEditControl.cmdSave)
         WaitFor(Function() Forms.frmEditControl.lblLast1.Text = "5", "the sent parameter")
         WaitForController(75, 7, 76, 129, 32, 0, 0)
         Post(Sub() Forms.frmEditControl.cmdGeneratorType.SelectedItem = Forms.frmEditControl.cmdGeneratorType.Items.Cast(Of Object)().First(Function(i) Val(i) = 30))
@@ -372,12 +344,8 @@ Public Class JobTests
         Post(Sub() Forms.frmMain.mnuEditRetry.PerformClick())
         WaitFor(Function() Forms.frmEditRetry.Visible And Forms.frmEditRetry.txtRetryDelayHours.Text = "1", "the read parameters")
         Assert.Equal("5", OnUi(Function() Forms.frmEditRetry.txtRetryTimes.Text))
-        Post(Sub()
-                 Forms.frmEditRetry.txtRetryTimes.Text = "7"
-                 Forms.frmEditRetry.txtRetryDelayMins.Text = "30"
-                 Forms.frmEditRetry.cmdSave.Enabled = True
-                 Forms.frmEditRetry.cmdSave.PerformClick()
-             End Sub)
+        OnUi(Sub() Forms.frmEditRetry.txtRetryTimes.Text = "7")
+        TypeAndClick(Function() Forms.frmEditRetry.txtRetryDelayMins, "30", Function() Forms.frmEditRetry.cmdSave)
         WaitForController(61, 7, 81, 24, 21, 0, 0)
         WaitForController(61, 7, 77, 7, 0, 0, 0)
     End Sub
@@ -388,11 +356,7 @@ Public Class JobTests
         Unlock()
         Post(Sub() Forms.frmMain.mnuChargeTimeout.PerformClick())
         WaitFor(Function() Forms.frmSetupChargeTimeout.Visible And Forms.frmSetupChargeTimeout.txtChargeTimeout.Text = "120", "the read timeout")
-        Post(Sub()
-                 Forms.frmSetupChargeTimeout.txtChargeTimeout.Text = "48"
-                 Forms.frmSetupChargeTimeout.cmdSave.Enabled = True
-                 Forms.frmSetupChargeTimeout.cmdSave.PerformClick()
-             End Sub)
+        TypeAndClick(Function() Forms.frmSetupChargeTimeout.txtChargeTimeout, "48", Function() Forms.frmSetupChargeTimeout.cmdSave)
         ' 48 hours is 172800 seconds.
         WaitForController(61, 7, 73, 0, 163, 2, 0)
     End Sub

@@ -185,6 +185,15 @@ Public Module Program
         WaitFor(Function() System.Windows.Forms.Form.ActiveForm Is form(), "the window to be active")
     End Sub
 
+    ''' <summary>Types into a box and clicks the button that typing enables, as a user does.</summary>
+    Friend Sub TypeAndClick(ByVal box As Func(Of TextBox), ByVal text As String, ByVal button As Func(Of Button))
+        Post(Sub()
+                 box().Text = text
+                 button().Enabled = True
+                 button().PerformClick()
+             End Sub)
+    End Sub
+
     ''' <summary>Unlocks the advanced tools as a user does: A, D, T on Test > Charger's Close.</summary>
     Friend Sub Unlock()
         If OnUi(Function() AdvancedMode <> 0) Then Return
