@@ -385,6 +385,9 @@ Public Class JobTests
         OnUi(Sub() Forms.frmMain.tabDPC.SelectedTab = Forms.frmMain.tabConfiguration)
         WaitFor(Function() Forms.frmMain.panelLegacyAlarms.Visible, "the legacy alarm panel")
         Assert.Equal("ONLINE - Running in Legacy Mode", OnUi(Function() Forms.frmMain.lblActiveConfiguration.Text))
+        ' Setup > Alarms opens the legacy form for this firmware.
+        Open(Function() Forms.frmMain.mnuSetupAlarms, Function() Forms.frmSetupAlarmsLegacy)
+        OnUi(Sub() Forms.frmSetupAlarmsLegacy.Hide())
         StartProgram()
     End Sub
 End Class
