@@ -3,7 +3,7 @@
 ' keeps: the ID, the settings and clock, the readings, the float table by address, the retry
 ' status and the event log. Each write changes that state so that the program reads it back, and
 ' each write whose event code the program names is logged with the controller's clock. Every
-' packet received is printed to standard output.
+' packet received is printed to standard output, after a line "ready" once it listens.
 '
 ' Use: Controller.exe PTY [--rev N] [--alarms N] [--retry]
 '   --rev N     firmware revision (9 or below is the legacy protocol)
@@ -72,6 +72,7 @@ Module Controller
         tcflush(CType(PortIn, FileStream).SafeFileHandle.DangerousGetHandle().ToInt32(), 0)
         PortOut = New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
         LogEvent(1)
+        Console.WriteLine("ready")
         Do
             Dim packet As Byte() = ReadPacket()
             If packet Is Nothing Then Exit Do

@@ -45,13 +45,12 @@ Public Class ErrorPathTests
         Open(Function() Forms.frmMain.mnuTestAlarms, Function() Forms.frmTestAlarms)
         Post(Sub() Raise(Forms.frmTestAlarms.chkAlarm1, "OnClick", EventArgs.Empty))
         Assert.Contains("Unable to communicate", AnswerBox("Cancel"))
-        ' Back before the error box is answered and polling resumes.
-        StartController(New String() {})
-        Threading.Thread.Sleep(1500)
         Assert.Equal("Error setting the alarm outputs.", AnswerBox("OK"))
         ' The output the controller did not confirm shows as released.
         WaitFor(Function() Not Forms.frmTestAlarms.chkAlarm1.Checked, "output 1 released")
         OnUi(Sub() Forms.frmTestAlarms.cmdClose.PerformClick())
+        ' Polling resumes and finds no controller either.
+        Assert.Contains("SA Error  2", AnswerBox("Cancel"))
         StartProgram()
         Assert.False(ControllerGot(72), "the controller got the packets sent while it was off")
     End Sub

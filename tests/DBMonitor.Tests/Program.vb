@@ -132,6 +132,10 @@ Public Module Program
                                                   End SyncLock
                                               End Sub
         Device.BeginOutputReadLine()
+        Dim until As DateTime = DateTime.Now.AddSeconds(15)
+        While Not ControllerGot() And DateTime.Now < until
+            Thread.Sleep(50)
+        End While
         Return Device
     End Function
 
@@ -143,9 +147,9 @@ Public Module Program
         DeviceArgs = Nothing
     End Sub
 
-    ''' <summary>True once the controller has received a packet that starts with these bytes.</summary>
+    ''' <summary>True once the controller has received a packet that starts with these bytes (with none: once it listens).</summary>
     Friend Function ControllerGot(ByVal ParamArray bytes As Integer()) As Boolean
-        Dim head As String = "rx " & String.Join(",", bytes)
+        Dim head As String = If(bytes.Length = 0, "ready", "rx " & String.Join(",", bytes))
         SyncLock Received
             Return Received.Any(Function(l) l = head Or l.StartsWith(head & ","))
         End SyncLock
