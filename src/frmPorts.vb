@@ -26,7 +26,7 @@ Public Class frmPorts
 
     ''' <summary>
     ''' Bytes are collected only while DataStatus is 255 (reply pending), so a finished result is
-    ''' not overwritten. This event runs off the UI thread.
+    ''' not overwritten. This event runs off the UI thread; tmrRecvPoll runs it on the UI thread.
     ''' </summary>
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
 

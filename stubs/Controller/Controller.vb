@@ -108,20 +108,21 @@ Module Controller
         packet(0) = command
         packet(1) = CByte(payload.Length + 2)
         payload.CopyTo(packet, 2)
-        Dim sum As Integer = 0
-        For i As Integer = 1 To packet.Length - 2
-            sum += packet(i)
-        Next
-        packet(packet.Length - 1) = CByte((256 - (sum And 255)) And 255)
+        packet(packet.Length - 1) = CByte((256 - Sum(packet, packet.Length - 2)) And 255)
         Return packet
     End Function
 
-    Private Function Answer(ByVal p As Byte()) As Byte()
-        Dim sum As Integer = 0
-        For i As Integer = 1 To p.Length - 1
-            sum += p(i)
+    ''' <summary>Bytes 1 to last summed modulo 256: 0 over a whole packet with its checksum.</summary>
+    Private Function Sum(ByVal packet As Byte(), ByVal last As Integer) As Integer
+        Dim total As Integer = 0
+        For i As Integer = 1 To last
+            total += packet(i)
         Next
-        If p(1) < 2 OrElse (sum And 255) <> 0 Then Return Frame(3, New Byte() {})   ' checksum error
+        Return total And 255
+    End Function
+
+    Private Function Answer(ByVal p As Byte()) As Byte()
+        If p(1) < 2 OrElse Sum(p, p.Length - 1) <> 0 Then Return Frame(3, New Byte() {})   ' checksum error
         Select Case p(0)
             Case 62 : Return Frame(62, Settings())
             Case 63 : Return Frame(63, Id())
