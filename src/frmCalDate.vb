@@ -19,7 +19,8 @@ Public Class frmCalDate
     ''' Refills the labels each time the form is shown, since the date may not change between
     ''' showings.
     ''' </summary>
-    Private Sub frmCalDate_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmCalDate_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then EnableForms() : Return
         lblMonth.Text = CStr(dateCalDate.Value.Month)
         lblDay.Text = CStr(dateCalDate.Value.Day)
         Dim S1 As String

@@ -5,7 +5,8 @@ Public Class frmCalGenCurrent
   End Sub
 
 
-  Private Sub frmCalGenCurrent_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+  Private Sub frmCalGenCurrent_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+    If Not Visible Then EnableForms() : Return
     ' Span starts disabled on each activation and needs a fresh accepted keystroke.
     cmdSpan.Enabled = False
   End Sub

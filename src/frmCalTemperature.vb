@@ -4,7 +4,8 @@ Public Class frmCalTemperature
     ''' Refreshes the reading and unit label on every activation, and keeps Update off until the
     ''' operator types.
     ''' </summary>
-    Private Sub frmCalTemperature_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmCalTemperature_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+        If Not Visible Then EnableForms() : Return
         txtMeasured.Text = Format(BatteryTemperature, "##0")
         ' Bit value 2 of ChargerOptions selects Celsius for display and entry.
         If ChargerOptions And 2 Then

@@ -79,6 +79,7 @@ Public Class frmEditControl
         Dim Answer As Single
         If Param < Val(lblMin.Text) Or Param > Val(lblMax.Text) Then
             Answer = MsgBox("New parameter is out of range.", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxSetForeground, "Calibration Value Error")
+            frmMain.tmrPoll.Enabled = True
             Exit Sub
         End If
 

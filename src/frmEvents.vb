@@ -240,6 +240,7 @@ Public Class frmEvents
         frmMain.tmrReceive.Enabled = False
         tmrRead.Enabled = True
         gridEvents.RowCount = 0
+        EventsSaved = 0
     End Sub
 
     ''' <summary>
@@ -372,6 +373,7 @@ Public Class frmEvents
         'Update display
         'First, start reading event table from beginning
         gridEvents.RowCount = 0
+        EventsSaved = 0
         'Set poll counter back to beginning
         Seq = 0
         ' After the reset the header is read again so the new and total counts show the device's

@@ -32,7 +32,8 @@ Public Class frmGauges
     ''' Activated runs on every activation, not only the first show, so every scale and range set
     ''' here is reapplied each time the window regains focus.
     ''' </summary>
-    Private Sub frmGauges_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmGauges_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+        If Not Visible Then Return
 
         ' ChargerOptions bit &H4 selects the higher battery range (16-32 instead of 8-16) and 40
         ' instead of 20 on the generator volts scale. For the same ChargerWatts, the amps maximum

@@ -138,4 +138,8 @@ Public Class frmPorts
     Private Sub lstPorts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPorts.SelectedIndexChanged
         cmdOK.Enabled = True
     End Sub
+
+    Private Sub frmPorts_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Visible Then EnableForms()
+    End Sub
 End Class

@@ -97,15 +97,7 @@ Public Class frmSA
         End Select
     End Sub
 
-    ''' <summary>
-    ''' Under Mono the windows that a message box disabled just before this dialog stay disabled
-    ''' after it, so they are enabled again when it hides.
-    ''' </summary>
     Private Sub frmSA_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        If Not Visible Then
-            For Each f As Form In Application.OpenForms
-                f.Enabled = True
-            Next
-        End If
+        If Not Visible Then EnableForms()
     End Sub
 End Class

@@ -85,4 +85,8 @@ Public Class frmSetClock
         tmrClockTick.Enabled = True
 
     End Sub
+
+    Private Sub frmSetClock_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Visible Then EnableForms()
+    End Sub
 End Class

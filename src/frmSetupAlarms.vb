@@ -144,7 +144,8 @@ Public Class frmSetupAlarms
     ''' stored Alarm1Enable/Alarm2Enable bits. Bit n of each mask drives checkbox Bn in its column,
     ''' for n from 0 to 11.
     ''' </summary>
-    Private Sub frmSetupAlarms_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmSetupAlarms_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then EnableForms() : Return
         ' Checked alarms are enabled
 
         If (Alarm1Enable And 1) Then

@@ -86,7 +86,8 @@ Public Class frmSetupAlarmsLegacy
         frmMain.tmrPoll.Enabled = True
     End Sub
 
-    Private Sub frmSetupAlarmsLegacy_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmSetupAlarmsLegacy_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+        If Not Visible Then EnableForms() : Return
         ' CPU 1 = A1 CPU 2 = A2
         If Alarm1Enable And &H1 Then
             lblA1B0.Checked = True

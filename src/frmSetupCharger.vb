@@ -94,7 +94,8 @@ Public Class frmSetupCharger
 
     End Sub
 
-    Private Sub frmSetupCharger_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+    Private Sub frmSetupCharger_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Visible Then EnableForms() : Return
         'Every time the form is activated, set the controls to the current values,
         'in case the charger enters charge and changes all of these values
 

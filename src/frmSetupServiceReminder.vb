@@ -130,4 +130,8 @@ Public Class frmSetupServiceReminder
     Private Sub frmSetupServiceReminder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
+
+    Private Sub frmSetupServiceReminder_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Visible Then EnableForms()
+    End Sub
 End Class

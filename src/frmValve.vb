@@ -9,7 +9,8 @@ Public Class frmValve
         frmMain.tmrPoll.Enabled = True
     End Sub
 
-    Private Sub frmValve_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmValve_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+        If Not Visible Then Return
         ' set buttons are visible or not
         If AdvancedMode Then
             cmdValveClose.Visible = True

@@ -427,10 +427,10 @@ Module subs
     Public Function BytesToTime() As String
         Dim TimeStr As String
 
-        ' A value above 128 marks 24-hour mode; otherwise a value above 32 marks PM. The rest is
-        ' BCD hours. For example, 152 gives 18, and 37 gives 05 PM. The TOD_ fields are changed in
-        ' place.
-        If (TOD_Hour > 128) Then
+        ' A value of 128 or above marks 24-hour mode; otherwise a value above 32 marks PM. The rest
+        ' is BCD hours. For example, 152 gives 18, 128 gives 00, and 37 gives 05 PM. The TOD_
+        ' fields are changed in place.
+        If (TOD_Hour >= 128) Then
             TOD_24Hour = True
             TOD_Hour = TOD_Hour - 128
             TOD_Hour = BCD2BIN(TOD_Hour)
@@ -698,7 +698,7 @@ Module subs
             If Pause_SAdiag <> 0 Then
                 frmSAdiagnostics.lblTransmit.Text = "{"
                 Dim TheString As String = ""
-                For i As Integer = 0 To m
+                For i As Integer = 0 To m - 1
                     TheString = TheString & Str(TransBuffer(i)) & ","
                 Next
                 frmSAdiagnostics.lblTransmit.Text = TheString
@@ -730,4 +730,14 @@ Module subs
         BCD2BIN = BCDbyte
 
     End Function
+
+    ''' <summary>
+    ''' Under Mono, ShowDialog disables the open windows and enables them again only when the
+    ''' dialog closes, so each dialog that hides instead calls this once it is hidden.
+    ''' </summary>
+    Public Sub EnableForms()
+        For Each f As Form In Application.OpenForms
+            f.Enabled = True
+        Next
+    End Sub
 End Module

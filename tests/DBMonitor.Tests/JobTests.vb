@@ -34,6 +34,8 @@ Public Class JobTests
                  Forms.frmPorts.lstPorts.SelectedItem = PortName
                  Forms.frmPorts.cmdOK.PerformClick()
              End Sub)
+        WaitFor(Function() Forms.frmMain.tmrPoll.Enabled, "polling")
+        Assert.True(OnUi(Function() Forms.frmMain.Enabled), "the main window is usable")
         StartProgram()
         Assert.Equal(PortName, File.ReadAllLines(Path.Combine(Folder, "settings.ini"))(0))
     End Sub
@@ -91,6 +93,16 @@ Public Class JobTests
                  Forms.frmGauges.cmdClose.PerformClick()
                  Assert.True(Forms.frmMain.tmrPoll.Enabled)
              End Sub)
+        ' Opened again and closed at once, the gauges leave the whole polling cycle to the main window.
+        Post(Sub()
+                 Forms.frmMain.mnuViewGauges.PerformClick()
+                 Forms.frmGauges.cmdClose.PerformClick()
+             End Sub)
+        Threading.Thread.Sleep(1500)
+        OnUi(Sub()
+                 Assert.True(Forms.frmMain.tmrPoll.Enabled And Forms.frmMain.tabDPC.Visible)
+                 Assert.False(Forms.frmGauges.tmrUpdate.Enabled)
+             End Sub)
     End Sub
 
     <Fact>
@@ -118,16 +130,25 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job07_ClearAndTagEvents()
-        StartProgram()
+        FreshController()
         Open(Function() Forms.frmMain.mnuViewEventLog, Function() Forms.frmEvents)
-        WaitFor(Function() Not Forms.frmEvents.tmrRead.Enabled, "the header")
+        WaitFor(Function() Not Forms.frmEvents.tmrRead.Enabled And Forms.frmEvents.lblTotalEvents.Text = " 1", "the header")
+        OnUi(Sub() ClickLink(Forms.frmEvents.linkNewEvents))
+        WaitFor(Function() Forms.frmEvents.gridEvents.Rows.Count = 1 And Forms.frmEvents.mnuExport.Enabled, "the events")
         Post(Sub() Forms.frmEvents.mnuResetNewEvents.PerformClick())
         AnswerBox("OK")
         WaitFor(Function() Forms.frmEvents.lblNewEvents.Text = " 0" And Forms.frmEvents.lblTotalEvents.Text <> " 0", "no new events")
         Post(Sub() Forms.frmEvents.mnuClear.PerformClick())
         Assert.Contains("clear ALL events", AnswerBox("OK"))
         WaitFor(Function() Forms.frmEvents.lblTotalEvents.Text = " 0", "an empty table")
-        OnUi(Sub() Forms.frmEvents.cmdClose.PerformClick())
+        ' The export holds none of the cleared events.
+        Dim report As String = Path.Combine(Folder, "cleared.txt")
+        OnUi(Sub()
+                 Forms.frmEvents.dlgSaveFile.FileName = report
+                 Raise(Forms.frmEvents.dlgSaveFile, "OnFileOk", New ComponentModel.CancelEventArgs())
+                 Forms.frmEvents.cmdClose.PerformClick()
+             End Sub)
+        Assert.DoesNotContain("Power ON", File.ReadAllText(report))
     End Sub
 
     <Fact>
@@ -160,6 +181,14 @@ Public Class JobTests
              End Sub)
         WaitFor(Function() IsChecked(Forms.frmMain.lblA2B1) = Not before, "the enable strip")
         Assert.True(OnUi(Function() IsChecked(Forms.frmMain.lblA1B0)))
+        ' Opened again it shows the saved masks, and Cancel asks nothing and gives the main window back.
+        Open(Function() Forms.frmMain.mnuSetupAlarms, Function() Forms.frmSetupAlarms)
+        OnUi(Sub()
+                 Assert.Equal(Not before, Forms.frmSetupAlarms.lblA2B1.Checked)
+                 Assert.False(Forms.frmSetupAlarms.cmdSave.Enabled)
+                 Forms.frmSetupAlarms.cmdCancel.PerformClick()
+             End Sub)
+        WaitFor(Function() Not Forms.frmSetupAlarms.Visible And Forms.frmMain.Enabled, "the main window to be usable")
     End Sub
 
     <Fact>
@@ -233,6 +262,13 @@ Public Class JobTests
              End Sub)
         WaitFor(Function() Forms.frmMain.lblCalDate.Text = New DateTime(2026, 11, 3).ToString("D") And
                            Forms.frmMain.lblBatTemp.Text = "80", "the date and temperature")
+        ' Opened again it shows the current reading, with Update off until the operator types.
+        Open(Function() Forms.frmMain.mnuCalBatTemp, Function() Forms.frmCalTemperature)
+        OnUi(Sub()
+                 Assert.Equal("80", Forms.frmCalTemperature.txtMeasured.Text)
+                 Assert.False(Forms.frmCalTemperature.cmdSave.Enabled)
+                 Forms.frmCalTemperature.cmdCancel.PerformClick()
+             End Sub)
     End Sub
 
     <Fact>
@@ -293,8 +329,7 @@ Public Class JobTests
         Post(Sub() Forms.frmMain.mnuTestValve.PerformClick())
         Assert.Contains("Never manually operate", AnswerBox("OK"))
         WaitFor(Function() Forms.frmValve.Visible, "the valve window")
-        OnUi(Sub() Forms.frmValve.Activate())
-        ' Activated shows the advanced buttons.
+        ' Shown, with no click on it, the window has the advanced buttons.
         WaitFor(Function() Forms.frmValve.cmdValveOpen.Visible, "the valve buttons")
         OnUi(Sub() Forms.frmValve.cmdValveOpen.PerformClick())
         WaitFor(Function() Forms.frmValve.lblOpened.Visible And Not Forms.frmValve.lblClosed.Visible, "valve opened")
@@ -312,6 +347,8 @@ Public Class JobTests
                            Forms.frmSAdiagnostics.lblTransmit.Text.StartsWith(" 6"), "a traced packet")
         OnUi(Sub() Forms.frmSAdiagnostics.cmdPause.PerformClick())
         Dim paused As String = OnUi(Function() Forms.frmSAdiagnostics.lblTransmit.Text)
+        ' A poll is the command, the length 2 and the checksum, and no byte after it.
+        Assert.Matches("^ 6[234], 2, 254,$", paused)
         Threading.Thread.Sleep(1500)
         Assert.Equal(paused, OnUi(Function() Forms.frmSAdiagnostics.lblTransmit.Text))
         OnUi(Sub() Forms.frmSAdiagnostics.Hide())
@@ -325,6 +362,10 @@ Public Class JobTests
         AnswerBox("OK")
         WaitFor(Function() Forms.frmEditControl.Visible, "the control window")
         OnUi(Sub() Forms.frmEditControl.cmdPgain.PerformClick())
+        ' A value out of its range is refused, and polling goes on.
+        TypeAndClick(Function() Forms.frmEditControl.txtNewValue, "25", Function() Forms.frmEditControl.cmdSave)
+        Assert.Contains("out of range", AnswerBox("OK"))
+        WaitFor(Function() Forms.frmMain.tmrPoll.Enabled, "polling after the refused parameter")
         TypeAndClick(Function() Forms.frmEditControl.txtNewValue, "5", Function() Forms.frmEditControl.cmdSave)
         WaitFor(Function() Forms.frmEditControl.lblLast1.Text = "5", "the sent parameter")
         WaitForController(75, 7, 76, 129, 32, 0, 0)
@@ -385,9 +426,10 @@ Public Class JobTests
         OnUi(Sub() Forms.frmMain.tabDPC.SelectedTab = Forms.frmMain.tabConfiguration)
         WaitFor(Function() Forms.frmMain.panelLegacyAlarms.Visible, "the legacy alarm panel")
         Assert.Equal("ONLINE - Running in Legacy Mode", OnUi(Function() Forms.frmMain.lblActiveConfiguration.Text))
-        ' Setup > Alarms opens the legacy form for this firmware.
+        ' Setup > Alarms opens the legacy form for this firmware; Cancel with nothing edited asks nothing.
         Open(Function() Forms.frmMain.mnuSetupAlarms, Function() Forms.frmSetupAlarmsLegacy)
-        OnUi(Sub() Forms.frmSetupAlarmsLegacy.Hide())
+        Post(Sub() Forms.frmSetupAlarmsLegacy.cmdCancel.PerformClick())
+        WaitFor(Function() Not Forms.frmSetupAlarmsLegacy.Visible And Forms.frmMain.Enabled, "the main window to be usable")
         StartProgram()
     End Sub
 End Class

@@ -78,12 +78,6 @@ Public Module Program
             For Each box As Form In OnUi(Function() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" And f.Visible).ToList())
                 OnUi(Sub() box.Controls.OfType(Of Button)().Last().PerformClick())
             Next
-            ' Mono leaves the windows disabled after an error box that follows the exchange dialog.
-            OnUi(Sub()
-                     For Each f As Form In Application.OpenForms
-                         f.Enabled = True
-                     Next
-                 End Sub)
         End If
         If DeviceArgs Is Nothing OrElse String.Join(" ", controllerArgs) <> DeviceArgs Then
             ' Polling stops first, so that no poll goes unanswered meanwhile.
@@ -175,18 +169,19 @@ Public Module Program
                     If box IsNot Nothing Then answer = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = button)
                     Return answer IsNot Nothing
                 End Function, "a message box with " & button)
-        Return OnUi(Function()
-                        answer.PerformClick()
-                        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                    End Function)
+        Dim text As String = OnUi(Function() CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+        ' A click that comes before the box runs its own loop is lost, so it is given until the box closes.
+        WaitFor(Function()
+                    If box.Visible Then answer.PerformClick()
+                    Return Not box.Visible
+                End Function, "the box to close")
+        Return text
     End Function
 
-    ''' <summary>Shows a form from its menu item and activates it, as a user's click on it does.</summary>
+    ''' <summary>Shows a form from its menu item, with no click on the form itself.</summary>
     Friend Sub Open(ByVal item As Func(Of ToolStripMenuItem), ByVal form As Func(Of Form))
         Post(Sub() item().PerformClick())
         WaitFor(Function() form().Visible, "the window")
-        OnUi(Sub() form().Activate())
-        WaitFor(Function() System.Windows.Forms.Form.ActiveForm Is form(), "the window to be active")
     End Sub
 
     ''' <summary>Types into a box and clicks the button that typing enables, as a user does.</summary>
@@ -209,6 +204,7 @@ Public Module Program
              End Sub)
         Assert.Contains("OK to Enable", AnswerBox("OK"))
         AnswerBox("OK")
+        WaitFor(Function() AdvancedMode <> 0, "the advanced tools")
         OnUi(Sub() Forms.frmTestCharger.cmdClose.PerformClick())
     End Sub
 

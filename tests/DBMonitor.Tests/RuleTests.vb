@@ -67,6 +67,9 @@ Public Class RuleTests
 
                  TOD_Hour = &H93 : TOD_Minute = &H5 : TOD_Second = &H9
                  Assert.Equal("13:05:09", BytesToTime())
+                 ' &H80 is hour 00 of the 24-hour mode.
+                 TOD_Hour = &H80 : TOD_Minute = &H7 : TOD_Second = &H13
+                 Assert.Equal("00:07:13", BytesToTime())
                  TOD_Hour = &H25 : TOD_Minute = &H30 : TOD_Second = 0
                  Assert.Equal("05:30:00 PM", BytesToTime())
                  TOD_Hour = &H11 : TOD_Minute = 0 : TOD_Second = 0
