@@ -45,7 +45,7 @@ Public Class frmCalBattery
         End If
     End Sub
 
-    Private Sub frmCalBattery_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub frmCalBattery_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then EnableForms() : Return
         ' The box shows the current reading and Update stays off until the operator types.
         txtMeasured.Text = Format(BatteryVolts, "#0.00")

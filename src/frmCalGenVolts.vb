@@ -57,10 +57,10 @@ Public Class frmCalGenVolts
 
     End Sub
 
-    Private Sub frmCalGenVolts_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub frmCalGenVolts_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then EnableForms() : Return
-        ' This runs on every activation, so the box shows the current reading and Update stays off
-        ' until the operator types.
+        ' This runs each time the form is shown, so the box shows the current reading and Update
+        ' stays off until the operator types.
         txtMeasured.Text = Format(GeneratorVolts, "#0.00")
         cmdSave.Enabled = False
     End Sub

@@ -1,10 +1,10 @@
 Public Class frmCalTemperature
 
     ''' <summary>
-    ''' Refreshes the reading and unit label on every activation, and keeps Update off until the
-    ''' operator types.
+    ''' Refreshes the reading and unit label each time the form is shown, and keeps Update off
+    ''' until the operator types.
     ''' </summary>
-    Private Sub frmCalTemperature_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub frmCalTemperature_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then EnableForms() : Return
         txtMeasured.Text = Format(BatteryTemperature, "##0")
         ' Bit value 2 of ChargerOptions selects Celsius for display and entry.

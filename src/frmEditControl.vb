@@ -61,8 +61,8 @@ Public Class frmEditControl
         ' 0.12345 to "0.1235".
         cmdPgain.Text = Format(Pgain, "0.0###")
         cmdIntResetClose.Text = Format(IntegralResetClose, "####0")
-        cmdIntResetOpen.Text = Format(IntegralResetOpen, "#####0")
-        cmdIntThresholdOpen.Text = Format(IntegralThresholdOpen, "####0")
+        cmdIntResetOpen.Text = Format(IntegralResetOpen, "0.0###")
+        cmdIntThresholdOpen.Text = Format(IntegralThresholdOpen, "0.0###")
         cmdSetpointBandUpper.Text = Format(SetpointDeadbandUpper, "#0.0##")
         cmdSetpointBandLower.Text = Format(SetpointDeadbandLower, "#0.0##")
     End Sub

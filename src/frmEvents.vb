@@ -68,7 +68,10 @@ Public Class frmEvents
                         If RecvBuffer(0) = TransBuffer(0) Then
                             'Check address byte
                             If DataStatus <> 1 Then
+                                tmrRead.Enabled = False
                                 response = MsgBox("Packet Error", CType(&H40000, MsgBoxStyle))
+                                tmrRead.Enabled = True
+                                Seq = 50    'Error, give up
                             Else
                                 'Good packet!!!
                                 Seq = 60
@@ -285,6 +288,7 @@ Public Class frmEvents
                         End If
                         If AllEventsRemaining <> 0 Then
                             AllEventsRemaining = AllEventsRemaining - 1
+                            EventSeq = 0
                         Else
                             'Error
                             Beep()
@@ -293,7 +297,6 @@ Public Class frmEvents
                             tmrReadEvents.Enabled = True
                             EventSeq = 2
                         End If
-                        EventSeq = 0
                     Else
                         EventsRead = EventsRead + 1
                         lblEventsRead.Text = Str(EventsRead)

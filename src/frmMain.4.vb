@@ -262,7 +262,7 @@ Partial Public Class frmMain
         '3 = 2v
         If (AlarmState And Alarms.AlarmService) <> 0 Then
             lblAC3.BackColor = Color.Yellow
-            Legacy2C.BackColor = Color.LightCoral
+            Legacy2C.BackColor = Color.Yellow
         Else
             lblAC3.BackColor = Color.White
             Legacy2C.BackColor = Color.White

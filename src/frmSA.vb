@@ -67,7 +67,11 @@ Public Class frmSA
                                 'good pack so so done
                                 Seq = 60
                             Else
+                                ' Stopped under the box like the other errors, then the exchange ends.
+                                tmrSave.Enabled = False
                                 slask = MsgBox("Packet error", MsgBoxStyle.OkOnly + MsgBoxStyle.MsgBoxSetForeground)
+                                tmrSave.Enabled = True
+                                Seq = 50
                             End If
                         Else
                             'oops this is bad, cause we got the wrong packet

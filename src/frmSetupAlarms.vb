@@ -1,7 +1,7 @@
 Public Class frmSetupAlarms
     ''' <summary>
     ''' Hidden rather than closed, so the same instance is reused and reloaded from the stored masks
-    ''' on its next Activated.
+    ''' when it is next shown.
     ''' </summary>
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Save is enabled only after a checkbox has changed, so this asks only when there are
@@ -140,11 +140,11 @@ Public Class frmSetupAlarms
     End Sub
 
     ''' <summary>
-    ''' Runs on every activation, so edits that were cancelled or left unsaved are replaced by the
-    ''' stored Alarm1Enable/Alarm2Enable bits. Bit n of each mask drives checkbox Bn in its column,
-    ''' for n from 0 to 11.
+    ''' Runs each time the form is shown, so edits that were cancelled or left unsaved are replaced
+    ''' by the stored Alarm1Enable/Alarm2Enable bits. Bit n of each mask drives checkbox Bn in its
+    ''' column, for n from 0 to 11.
     ''' </summary>
-    Private Sub frmSetupAlarms_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+    Private Sub frmSetupAlarms_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then EnableForms() : Return
         ' Checked alarms are enabled
 
@@ -277,13 +277,13 @@ Public Class frmSetupAlarms
 
     ''' <summary>
     ''' Any change marks the settings dirty. This also fires when the checkboxes are loaded from the
-    ''' masks, which is why Activated clears the flag last.
+    ''' masks, which is why the load clears the flag last.
     ''' </summary>
-    Private Sub lblA1B0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblA1B0.CheckedChanged
+    Private Sub lblA1B0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblA1B0.CheckedChanged, lblA1B6.CheckedChanged
         cmdSave.Enabled = True
     End Sub
 
-    Private Sub lblA2B0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblA2B0.CheckedChanged
+    Private Sub lblA2B0_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblA2B0.CheckedChanged, lblA2B6.CheckedChanged
         cmdSave.Enabled = True
     End Sub
 

@@ -1,18 +1,18 @@
 ''' <summary>
 ''' Each check box lblAxBn stands for bit n of the alarm enable mask of CPU x, as read from
-''' Alarm1Enable and Alarm2Enable in the Activated handler. Bits 0 to 7 travel in one byte and bits
-''' 8 to 11 in the low nibble of a second byte.
+''' Alarm1Enable and Alarm2Enable each time the form is shown. Bits 0 to 7 travel in one byte and
+''' bits 8 to 11 in the low nibble of a second byte.
 ''' </summary>
 Public Class frmSetupAlarmsLegacy
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        ' cmdSave is enabled only after a box has changed since the last Activated, so an
+        ' cmdSave is enabled only after a box has changed since the form was shown, so an
         ' untouched dialog closes without asking.
         If cmdSave.Enabled = True Then
             Beep()
             If MsgBox("OK to cancel changes?                   ", MsgBoxStyle.ApplicationModal + MsgBoxStyle.OkCancel + MsgBoxStyle.Question + 262144, "Cancel...") = MsgBoxResult.Cancel Then Exit Sub
         End If
-        ' Hide keeps the instance. The next Activated reloads every box from the stored masks, so
+        ' Hide keeps the instance. The next showing reloads every box from the stored masks, so
         ' cancelled changes are dropped.
         Me.Hide()
     End Sub
@@ -55,7 +55,7 @@ Public Class frmSetupAlarmsLegacy
         If lblA2B9.Checked = True Then temp2 += 2  ' Reserved
         If lblA2B10.Checked = True Then temp2 += 4  ' Generator Run Time Service Due (Latched)
         If lblA2B11.Checked = True Then temp2 += 8
-        ' The form is hidden before the send. When it is shown again, Activated reloads every box
+        ' The form is hidden before the send. When it is shown again, it reloads every box
         ' from Alarm1Enable and Alarm2Enable rather than keeping these choices.
         Me.Hide()
 
@@ -86,7 +86,7 @@ Public Class frmSetupAlarmsLegacy
         frmMain.tmrPoll.Enabled = True
     End Sub
 
-    Private Sub frmSetupAlarmsLegacy_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub frmSetupAlarmsLegacy_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then EnableForms() : Return
         ' CPU 1 = A1 CPU 2 = A2
         If Alarm1Enable And &H1 Then

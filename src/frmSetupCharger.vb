@@ -75,8 +75,8 @@ Public Class frmSetupCharger
         End If
 
         frmMain.tmrPoll.Enabled = True       'resume polling
-        ' The form is hidden rather than closed, so its fields survive and Activated refreshes
-        ' them next time.
+        ' The form is hidden rather than closed, so its fields survive and are refreshed the next
+        ' time it is shown.
         Me.Hide()
     End Sub
 
@@ -94,9 +94,9 @@ Public Class frmSetupCharger
 
     End Sub
 
-    Private Sub frmSetupCharger_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated, Me.VisibleChanged
+    Private Sub frmSetupCharger_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
         If Not Visible Then EnableForms() : Return
-        'Every time the form is activated, set the controls to the current values,
+        'Every time the form is shown, set the controls to the current values,
         'in case the charger enters charge and changes all of these values
 
         If AdvancedMode Then

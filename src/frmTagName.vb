@@ -53,7 +53,7 @@ Public Class frmTagName
         End If
     End Sub
 
-    Private Sub frmTagName_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+    Private Sub frmTagName_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then Return
         txtTagName.Text = TagName
         cmdSave.Enabled = False

@@ -159,6 +159,10 @@ Public Class JobTests
                  Forms.frmSetupCharger.opt24volt.PerformClick()
                  Forms.frmSetupCharger.cmdSave.PerformClick()
              End Sub)
+        ' Kept open by the warning's Cancel, the window keeps the choice for the next Save.
+        Assert.Contains("24 volt mode", AnswerBox("Cancel"))
+        Threading.Thread.Sleep(1000)
+        Post(Sub() Forms.frmSetupCharger.cmdSave.PerformClick())
         Assert.Contains("24 volt mode", AnswerBox("OK"))
         WaitFor(Function() Forms.frmMain.lblBatteryType.Text = "24 Volt Lead Acid", "24 volts on the Configuration tab")
         ' And back, which the 12.6 V battery agrees with.
@@ -181,13 +185,24 @@ Public Class JobTests
              End Sub)
         WaitFor(Function() IsChecked(Forms.frmMain.lblA2B1) = Not before, "the enable strip")
         Assert.True(OnUi(Function() IsChecked(Forms.frmMain.lblA1B0)))
-        ' Opened again it shows the saved masks, and Cancel asks nothing and gives the main window back.
+        ' Opened again it shows the saved masks. Bit 6 alone is an edit, which Cancel's question
+        ' can keep; Cancel with nothing edited asks nothing and gives the main window back.
         Open(Function() Forms.frmMain.mnuSetupAlarms, Function() Forms.frmSetupAlarms)
         OnUi(Sub()
                  Assert.Equal(Not before, Forms.frmSetupAlarms.lblA2B1.Checked)
                  Assert.False(Forms.frmSetupAlarms.cmdSave.Enabled)
-                 Forms.frmSetupAlarms.cmdCancel.PerformClick()
+                 Forms.frmSetupAlarms.lblA1B6.Checked = Not Forms.frmSetupAlarms.lblA1B6.Checked
+                 Assert.True(Forms.frmSetupAlarms.cmdSave.Enabled)
              End Sub)
+        CancelAndKeepEditing(Function() Forms.frmSetupAlarms.cmdCancel)
+        OnUi(Sub()
+                 Assert.NotEqual(IsChecked(Forms.frmMain.lblA1B6), Forms.frmSetupAlarms.lblA1B6.Checked)
+                 Assert.True(Forms.frmSetupAlarms.cmdSave.Enabled)
+             End Sub)
+        Post(Sub() Forms.frmSetupAlarms.cmdCancel.PerformClick())
+        AnswerBox("OK")
+        Open(Function() Forms.frmMain.mnuSetupAlarms, Function() Forms.frmSetupAlarms)
+        OnUi(Sub() Forms.frmSetupAlarms.cmdCancel.PerformClick())
         WaitFor(Function() Not Forms.frmSetupAlarms.Visible And Forms.frmMain.Enabled, "the main window to be usable")
     End Sub
 
@@ -234,6 +249,15 @@ Public Class JobTests
         StartProgram()
         Open(Function() Forms.frmMain.mnuSetupTagName, Function() Forms.frmTagName)
         WaitFor(Function() Forms.frmTagName.txtTagName.Text = TagName, "the tag in the box")
+        ' The window stays open beside the main one, and an edit outlives a visit there.
+        OnUi(Sub()
+                 Forms.frmTagName.txtTagName.Text = "7"
+                 Forms.frmMain.Activate()
+             End Sub)
+        Threading.Thread.Sleep(500)
+        OnUi(Sub() Forms.frmTagName.Activate())
+        Threading.Thread.Sleep(1000)
+        Assert.Equal("7", OnUi(Function() Forms.frmTagName.txtTagName.Text))
         TypeAndClick(Function() Forms.frmTagName.txtTagName, "PUMP STATION 4", Function() Forms.frmTagName.cmdSave)
         WaitFor(Function() Forms.frmMain.lblTag.Text = "PUMP STATION 4", "the new tag on the I.D. tab")
         Assert.False(OnUi(Function() Forms.frmTagName.Visible))
@@ -248,6 +272,8 @@ Public Class JobTests
             TypeAndClick(Function() Forms.frmCalBattery.txtMeasured, volts, Function() Forms.frmCalBattery.cmdSave)
             WaitFor(Function() Forms.frmMain.lblBatVolts.Text = volts, "the calibrated reading " & volts)
         Next
+        Open(Function() Forms.frmMain.mnuCalBatVolts, Function() Forms.frmCalBattery)
+        EditIsKeptAtCancel(Function() Forms.frmCalBattery.txtMeasured, Function() Forms.frmCalBattery.cmdSave, Function() Forms.frmCalBattery.cmdCancel)
     End Sub
 
     <Fact>
@@ -267,8 +293,8 @@ Public Class JobTests
         OnUi(Sub()
                  Assert.Equal("80", Forms.frmCalTemperature.txtMeasured.Text)
                  Assert.False(Forms.frmCalTemperature.cmdSave.Enabled)
-                 Forms.frmCalTemperature.cmdCancel.PerformClick()
              End Sub)
+        EditIsKeptAtCancel(Function() Forms.frmCalTemperature.txtMeasured, Function() Forms.frmCalTemperature.cmdSave, Function() Forms.frmCalTemperature.cmdCancel)
     End Sub
 
     <Fact>
@@ -286,6 +312,8 @@ Public Class JobTests
     <Fact>
     Public Sub Job17_GeneratorVoltsCalibration()
         StartProgram()
+        Open(Function() Forms.frmMain.mnuCalGenVolts, Function() Forms.frmCalGenVolts)
+        EditIsKeptAtCancel(Function() Forms.frmCalGenVolts.txtMeasured, Function() Forms.frmCalGenVolts.cmdSave, Function() Forms.frmCalGenVolts.cmdCancel)
         Open(Function() Forms.frmMain.mnuCalGenVolts, Function() Forms.frmCalGenVolts)
         TypeAndClick(Function() Forms.frmCalGenVolts.txtMeasured, "15", Function() Forms.frmCalGenVolts.cmdSave)
         ' 15000 mV as the controller's float: exponent 13, mantissa 1.8310546875.
@@ -426,7 +454,15 @@ Public Class JobTests
         OnUi(Sub() Forms.frmMain.tabDPC.SelectedTab = Forms.frmMain.tabConfiguration)
         WaitFor(Function() Forms.frmMain.panelLegacyAlarms.Visible, "the legacy alarm panel")
         Assert.Equal("ONLINE - Running in Legacy Mode", OnUi(Function() Forms.frmMain.lblActiveConfiguration.Text))
-        ' Setup > Alarms opens the legacy form for this firmware; Cancel with nothing edited asks nothing.
+        ' Setup > Alarms opens the legacy form for this firmware. An edit outlives Cancel's question,
+        ' and Cancel with nothing edited asks nothing.
+        Open(Function() Forms.frmMain.mnuSetupAlarms, Function() Forms.frmSetupAlarmsLegacy)
+        Dim edited As Boolean = OnUi(Function() Not Forms.frmSetupAlarmsLegacy.lblA1B3.Checked)
+        OnUi(Sub() Forms.frmSetupAlarmsLegacy.lblA1B3.Checked = edited)
+        CancelAndKeepEditing(Function() Forms.frmSetupAlarmsLegacy.cmdCancel)
+        Assert.Equal(edited, OnUi(Function() Forms.frmSetupAlarmsLegacy.lblA1B3.Checked))
+        Post(Sub() Forms.frmSetupAlarmsLegacy.cmdCancel.PerformClick())
+        AnswerBox("OK")
         Open(Function() Forms.frmMain.mnuSetupAlarms, Function() Forms.frmSetupAlarmsLegacy)
         Post(Sub() Forms.frmSetupAlarmsLegacy.cmdCancel.PerformClick())
         WaitFor(Function() Not Forms.frmSetupAlarmsLegacy.Visible And Forms.frmMain.Enabled, "the main window to be usable")

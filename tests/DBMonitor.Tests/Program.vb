@@ -178,8 +178,33 @@ Public Module Program
         Return text
     End Function
 
+    ''' <summary>
+    ''' Presses a dialog's Cancel and keeps the edits at its question, then gives the dialog the
+    ''' time to be active again.
+    ''' </summary>
+    Friend Sub CancelAndKeepEditing(ByVal cancel As Func(Of Button))
+        Post(Sub() cancel().PerformClick())
+        Assert.Contains("cancel", AnswerBox("Cancel"))
+        Thread.Sleep(1000)
+    End Sub
+
+    ''' <summary>Edits a dialog's box, checks that the edit outlives Cancel's question, then cancels.</summary>
+    Friend Sub EditIsKeptAtCancel(ByVal box As Func(Of TextBox), ByVal save As Func(Of Button), ByVal cancel As Func(Of Button))
+        OnUi(Sub()
+                 box().Text = "7"
+                 save().Enabled = True
+             End Sub)
+        CancelAndKeepEditing(cancel)
+        Assert.Equal("7", OnUi(Function() box().Text))
+        Post(Sub() cancel().PerformClick())
+        AnswerBox("OK")
+        WaitFor(Function() Not box().Visible, "the window to close")
+    End Sub
+
     ''' <summary>Shows a form from its menu item, with no click on the form itself.</summary>
     Friend Sub Open(ByVal item As Func(Of ToolStripMenuItem), ByVal form As Func(Of Form))
+        ' A dialog's last modal loop ends before it can be shown again.
+        WaitFor(Function() Not form().Modal, "the last showing to end")
         Post(Sub() item().PerformClick())
         WaitFor(Function() form().Visible, "the window")
     End Sub

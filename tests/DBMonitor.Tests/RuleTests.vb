@@ -164,6 +164,17 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub ControlParameterCaptionsKeepFractions()
+        OnUi(Sub()
+                 PutFloat(10, 0.9)
+                 PutFloat(14, 1.25)
+                 Forms.frmEditControl.UnpackGeneratorControl()
+                 Assert.Equal("0.9", Forms.frmEditControl.cmdIntResetOpen.Text)
+                 Assert.Equal("1.25", Forms.frmEditControl.cmdIntThresholdOpen.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub IdPacketTrimsTagAndChecksCalibrationDate()
         OnUi(Sub()
                  Array.Clear(RecvBuffer, 0, RecvBuffer.Length)
