@@ -109,18 +109,17 @@ Module Friends
 
     ' Bits of AlarmState, in the same layout as the alarm enables.
     Friend Enum Alarms
-        AlarmESD = &H1
-        AlarmHighBat = &H2
+        AlarmLostGenLink = &H1
         Alarm4SWDisabled = &H2
-        AlarmService = &H4
-        AlarmLowBat = &H8
-        Alarm4NoValveSignal = &H10
-        Alarm4Temperature = &H20
-        Alarm4RPM = &H40
-        AlarmSerial = &H80
-        AlarmCharger = &H100
-        Alarm4RetryTimes = &H200
-        Alarm4ChargeCurrent = &H400
-        Alarm4GeneratorVolts = &H800
+        AlarmESDInput = &H4
+        AlarmNoRPM = &H8
+        AlarmMaxPower = &H10
+        AlarmRPMSensor = &H20
+        AlarmValveSensor = &H40
+        AlarmValveFailed = &H80
+        AlarmOverRev = &H100
+        AlarmFullCharge = &H200
+        AlarmServiceDue = &H400
+        AlarmTempSensor = &H800
     End Enum
 End Module

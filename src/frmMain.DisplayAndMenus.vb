@@ -193,7 +193,7 @@ Partial Public Class frmMain
 
 
         'build alarm status colors
-        If (AlarmState And Alarms.AlarmESD) <> 0 Then
+        If (AlarmState And Alarms.AlarmLostGenLink) <> 0 Then
             lblAC1.BackColor = Color.LightCoral
             Legacy1C.BackColor = Color.LightCoral
         Else
@@ -201,7 +201,7 @@ Partial Public Class frmMain
             Legacy1C.BackColor = Color.White
         End If
         '8 = 2v
-        If (AlarmState And Alarms.AlarmLowBat) <> 0 Then
+        If (AlarmState And Alarms.AlarmNoRPM) <> 0 Then
             lblAC4.BackColor = Color.LightCoral
             Legacy3C.BackColor = Color.LightCoral
         ElseIf (ChargerStatus And CStats.StatusSetpointRest) <> 0 Then
@@ -212,7 +212,7 @@ Partial Public Class frmMain
             Legacy3C.BackColor = Color.White
         End If
         'a
-        If (AlarmState And Alarms.AlarmSerial) <> 0 Then
+        If (AlarmState And Alarms.AlarmValveFailed) <> 0 Then
             lblAC8.BackColor = Color.LightCoral
             Legacy4C.BackColor = Color.LightCoral
         Else
@@ -220,7 +220,7 @@ Partial Public Class frmMain
             Legacy4C.BackColor = Color.White
         End If
         '9
-        If (AlarmState And Alarms.AlarmCharger) <> 0 Then
+        If (AlarmState And Alarms.AlarmOverRev) <> 0 Then
             lblAC9.BackColor = Color.LightCoral
             Legacy5C.BackColor = Color.LightCoral
         Else
@@ -228,7 +228,7 @@ Partial Public Class frmMain
             Legacy5C.BackColor = Color.White
         End If
         'c
-        If (AlarmState And Alarms.Alarm4Temperature) <> 0 Then
+        If (AlarmState And Alarms.AlarmRPMSensor) <> 0 Then
             lblAC6.BackColor = Color.LightCoral
             Legacy8C.BackColor = Color.LightCoral
         Else
@@ -236,7 +236,7 @@ Partial Public Class frmMain
             Legacy8C.BackColor = Color.White
         End If
         'd
-        If (AlarmState And Alarms.Alarm4RPM) <> 0 Then
+        If (AlarmState And Alarms.AlarmValveSensor) <> 0 Then
             ' RPM has no legacy indicator.
             lblAC7.BackColor = Color.LightCoral
         Else
@@ -244,7 +244,7 @@ Partial Public Class frmMain
         End If
 
         '2 = 2v
-        If (AlarmState And Alarms.AlarmHighBat) <> 0 Then
+        If (AlarmState And Alarms.Alarm4SWDisabled) <> 0 Then
             lblAC2.BackColor = Color.Yellow
             Legacy6C.BackColor = Color.Yellow
         Else
@@ -252,7 +252,7 @@ Partial Public Class frmMain
             Legacy6C.BackColor = Color.White
         End If
         '5 = 2v
-        If (AlarmState And Alarms.Alarm4NoValveSignal) <> 0 Then
+        If (AlarmState And Alarms.AlarmMaxPower) <> 0 Then
             lblAC5.BackColor = Color.Yellow
             Legacy7C.BackColor = Color.Yellow
         Else
@@ -260,7 +260,7 @@ Partial Public Class frmMain
             Legacy7C.BackColor = Color.White
         End If
         '3 = 2v
-        If (AlarmState And Alarms.AlarmService) <> 0 Then
+        If (AlarmState And Alarms.AlarmESDInput) <> 0 Then
             lblAC3.BackColor = Color.Yellow
             Legacy2C.BackColor = Color.Yellow
         Else
@@ -268,7 +268,7 @@ Partial Public Class frmMain
             Legacy2C.BackColor = Color.White
         End If
         'b
-        If (AlarmState And Alarms.Alarm4ChargeCurrent) <> 0 Then
+        If (AlarmState And Alarms.AlarmServiceDue) <> 0 Then
             lblAC11.BackColor = Color.Yellow
             Legacy9C.BackColor = Color.Yellow
         Else
@@ -276,7 +276,7 @@ Partial Public Class frmMain
             Legacy9C.BackColor = Color.White
         End If
         'c
-        If (AlarmState And Alarms.Alarm4GeneratorVolts) <> 0 Then
+        If (AlarmState And Alarms.AlarmTempSensor) <> 0 Then
             lblAC12.BackColor = Color.Yellow
             Legacy10C.BackColor = Color.Yellow
         Else
@@ -284,7 +284,7 @@ Partial Public Class frmMain
             Legacy10C.BackColor = Color.White
         End If
 
-        If (AlarmState And Alarms.Alarm4RetryTimes) <> 0 Then
+        If (AlarmState And Alarms.AlarmFullCharge) <> 0 Then
             ' Retry times has no legacy indicator.
             lblAC10.BackColor = Color.Yellow
         Else
@@ -402,7 +402,7 @@ Partial Public Class frmMain
         End If
 
         If (ChargerOptions And COpts.ESDenable) <> 0 Then
-            If (AlarmState And Alarms.AlarmService) <> 0 Then
+            If (AlarmState And Alarms.AlarmESDInput) <> 0 Then
                 lblESD.ForeColor = Color.Red
                 lblESD.Text = "IN SHUTDOWN"
             Else
