@@ -135,7 +135,7 @@ Module DPC
 
         BatteryTemperature = BytesToFloat()
         ' This check for CF will keep the user from accidentally removing the degC label when converting from degF
-        If (ChargerOptions And &H2) <> 0 Then
+        If (ChargerOptions And COpts.CelciusEnable) <> 0 Then
             ' 77 degF becomes (77 - 32) / 1.8 = 25 degC.
             BatteryTemperature = (BatteryTemperature - 32) / 1.8
         End If
@@ -410,7 +410,7 @@ Module DPC
             Case Else
                 PercentDischarge2Volts = 0
         End Select
-        If (ChargerOptions And &H4) <> 0 Then 'These values are for 12V setpoint.  Here check for CB
+        If (ChargerOptions And COpts.Charger24Volts) <> 0 Then 'These values are for 12V setpoint.  Here check for CB
             PercentDischarge2Volts = PercentDischarge2Volts * 2
         End If
     End Function

@@ -8,7 +8,7 @@ Public Class frmCalTemperature
         If Not Visible Then EnableForms() : Return
         txtMeasured.Text = Format(BatteryTemperature, "##0")
         ' Bit value 2 of ChargerOptions selects Celsius for display and entry.
-        If ChargerOptions And 2 Then
+        If ChargerOptions And COpts.CelciusEnable Then
             lblBatTempUnits.Text = Convert.ToChar(176) & "C"
         Else
             lblBatTempUnits.Text = Convert.ToChar(176) & "F"
@@ -37,7 +37,7 @@ Public Class frmCalTemperature
         Seq = 0                                     'command worked OK?
         tmp = Val(txtMeasured.Text)
         ' Celsius entries are converted before sending, so 25 becomes 25 * 1.8 + 32 = 77.
-        If ChargerOptions And 2 Then
+        If ChargerOptions And COpts.CelciusEnable Then
             tmp = tmp * 1.8 + 32                    'calibrate always operates in Fahrenheit
         End If
         FloatToBytes(tmp)                           'setup Q_Bytes() with measured temp

@@ -497,66 +497,66 @@ Public Class frmEvents
             sw.Write("--Enabled Alarms for Alarm 1" + vbCrLf)
             ' Bit n-1 selects lblACn. For example, Alarm1Enable = &H5 lists lblAC1 and lblAC3.
             ' Bits &H40 and &H200 are not listed.
-            If (Alarm1Enable And &H1) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit0) <> 0 Then
                 sw.Write(frmMain.lblAC1.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H2) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit1) <> 0 Then
                 sw.Write(frmMain.lblAC2.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H4) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit2) <> 0 Then
                 sw.Write(frmMain.lblAC3.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H8) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit3) <> 0 Then
                 sw.Write(frmMain.lblAC4.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H10) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit4) <> 0 Then
                 sw.Write(frmMain.lblAC5.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H20) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit5) <> 0 Then
                 sw.Write(frmMain.lblAC6.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H80) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit7) <> 0 Then
                 sw.Write(frmMain.lblAC8.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H100) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit8) <> 0 Then
                 sw.Write(frmMain.lblAC9.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H400) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit10) <> 0 Then
                 sw.Write(frmMain.lblAC11.Text + vbCrLf)
             End If
-            If (Alarm1Enable And &H800) <> 0 Then
+            If (Alarm1Enable And AlEnB.AlEnBit11) <> 0 Then
                 sw.Write(frmMain.lblAC12.Text + vbCrLf)
             End If
 
             sw.Write("--Enabled Alarms for Alarm 2" + vbCrLf)
-            If (Alarm2Enable And &H1) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit0) <> 0 Then
                 sw.Write(frmMain.lblAC1.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H2) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit1) <> 0 Then
                 sw.Write(frmMain.lblAC2.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H4) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit2) <> 0 Then
                 sw.Write(frmMain.lblAC3.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H8) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit3) <> 0 Then
                 sw.Write(frmMain.lblAC4.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H10) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit4) <> 0 Then
                 sw.Write(frmMain.lblAC5.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H20) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit5) <> 0 Then
                 sw.Write(frmMain.lblAC6.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H80) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit7) <> 0 Then
                 sw.Write(frmMain.lblAC8.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H100) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit8) <> 0 Then
                 sw.Write(frmMain.lblAC9.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H400) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit10) <> 0 Then
                 sw.Write(frmMain.lblAC11.Text + vbCrLf)
             End If
-            If (Alarm2Enable And &H800) <> 0 Then
+            If (Alarm2Enable And AlEnB.AlEnBit11) <> 0 Then
                 sw.Write(frmMain.lblAC12.Text + vbCrLf)
             End If
 

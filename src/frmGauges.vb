@@ -38,7 +38,7 @@ Public Class frmGauges
         ' ChargerOptions bit &H4 selects the higher battery range (16-32 instead of 8-16) and 40
         ' instead of 20 on the generator volts scale. For the same ChargerWatts, the amps maximum
         ' here is about half the one in the Else branch (e.g. 100: 8 versus 16).
-        If ChargerOptions And &H4 Then
+        If ChargerOptions And COpts.Charger24Volts Then
             Me.gaugeBattery.LinearGauges("Default").Scales("Default").Maximum = 32
             Me.gaugeBattery.LinearGauges("Default").Scales("Default").Minimum = 16
 
@@ -271,7 +271,7 @@ Public Class frmGauges
         Me.lblBatVolts.Text = Format(BatteryVolts, "#0.00 V")
         ' Bit &H2 only changes the unit letter after the degree sign. BatteryTemperature is shown
         ' as received and never converted.
-        If (ChargerOptions And &H2) Then
+        If (ChargerOptions And COpts.CelciusEnable) Then
             Me.lblBatTemp.Text = Format(BatteryTemperature, "##0") + Convert.ToChar(&HB0) + "C"
         Else
             Me.lblBatTemp.Text = Format(BatteryTemperature, "##0") + Convert.ToChar(&HB0) + "F"
@@ -321,7 +321,7 @@ Public Class frmGauges
                 gaugeRPM.CircularGauges("Default").Pointers("Default").Value = RPM
 
                 lblBatVolts.Text = Format(BatteryVolts, "#0.00 V")
-                If (ChargerOptions And &H2) Then
+                If (ChargerOptions And COpts.CelciusEnable) Then
                     lblBatTemp.Text = Format(BatteryTemperature, "##0") + Convert.ToChar(&HB0) + "C"
                 Else
                     lblBatTemp.Text = Format(BatteryTemperature, "##0") + Convert.ToChar(&HB0) + "F"
@@ -342,17 +342,17 @@ Public Class frmGauges
                 ' Lamp precedence: ChargerStatus bit 8 wins, then AlarmState bit &H2, then
                 ' ChargerStatus bit 1 for charging, else standby. Both of the first two light
                 ' Disabled. Exactly one lamp is red after every status packet.
-                If ChargerStatus And 8 Then     ' Is it on
+                If ChargerStatus And CStats.StatusChargerDisabled Then     ' Is it on
                     ledStandby.BackColor = Color.White
                     ledCharging.BackColor = Color.White
                     ledDisabled.BackColor = Color.Red
                 Else
-                    If (AlarmState And &H2) Then
+                    If (AlarmState And Alarms.Alarm4SWDisabled) Then
                         ledStandby.BackColor = Color.White
                         ledCharging.BackColor = Color.White
                         ledDisabled.BackColor = Color.Red
                     Else
-                        If ChargerStatus And 1 Then
+                        If ChargerStatus And CStats.StatusCharging Then
                             ledStandby.BackColor = Color.White
                             ledCharging.BackColor = Color.Red
                             ledDisabled.BackColor = Color.White
@@ -368,7 +368,7 @@ Public Class frmGauges
 
         ' This runs on every tick, even when no status packet was handled, so the lost-com window
         ' follows AlarmState bit &H1 whether or not the readings are fresh.
-        If AlarmState And &H1 Then
+        If AlarmState And Alarms.AlarmLostGenLink Then
             frmLostGenCom.Show()
         Else
             frmLostGenCom.Hide()

@@ -32,54 +32,54 @@ Partial Public Class frmMain
             lblA1B0.Image = My.Resources.unchecked6x6
             Legacy1A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit1) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit1) <> 0 Then
             lblA1B1.Image = My.Resources.check6x6
             Legacy6A.Image = My.Resources.check6x6
         Else
             lblA1B1.Image = My.Resources.unchecked6x6
             Legacy6A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit2) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit2) <> 0 Then
             lblA1B2.Image = My.Resources.check6x6
             Legacy2A.Image = My.Resources.check6x6
         Else
             lblA1B2.Image = My.Resources.unchecked6x6
             Legacy2A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit3) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit3) <> 0 Then
             lblA1B3.Image = My.Resources.check6x6
             Legacy3A.Image = My.Resources.check6x6
         Else
             lblA1B3.Image = My.Resources.unchecked6x6
             Legacy3A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit4) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit4) <> 0 Then
             lblA1B4.Image = My.Resources.check6x6
             Legacy7A.Image = My.Resources.check6x6
         Else
             lblA1B4.Image = My.Resources.unchecked6x6
             Legacy7A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit5) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit5) <> 0 Then
             lblA1B5.Image = My.Resources.check6x6
             Legacy8A.Image = My.Resources.check6x6
         Else
             lblA1B5.Image = My.Resources.unchecked6x6
             Legacy8A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit6) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit6) <> 0 Then
             lblA1B6.Image = My.Resources.check6x6
         Else
             lblA1B6.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit7) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit7) <> 0 Then
             lblA1B7.Image = My.Resources.check6x6
             Legacy4A.Image = My.Resources.check6x6
         Else
             lblA1B7.Image = My.Resources.unchecked6x6
             Legacy4A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit8) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit8) <> 0 Then
             lblA1B8.Image = My.Resources.check6x6
             Legacy5A.Image = My.Resources.check6x6
         Else
@@ -87,19 +87,19 @@ Partial Public Class frmMain
             Legacy5A.Image = My.Resources.unchecked6x6
         End If
 
-        If (Alarm1Enable And AlEnB.ALEnBit9) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit9) <> 0 Then
             lblA1B9.Image = My.Resources.check6x6
         Else
             lblA1B9.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit10) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit10) <> 0 Then
             lblA1B10.Image = My.Resources.check6x6
             Legacy9A.Image = My.Resources.check6x6
         Else
             lblA1B10.Image = My.Resources.unchecked6x6
             Legacy9A.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm1Enable And AlEnB.ALEnBit11) <> 0 Then
+        If (Alarm1Enable And AlEnB.AlEnBit11) <> 0 Then
             lblA1B11.Image = My.Resources.check6x6
             Legacy10A.Image = My.Resources.check6x6
         Else
@@ -115,21 +115,21 @@ Partial Public Class frmMain
             lblA2B0.Image = My.Resources.unchecked6x6
             Legacy1B.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit1) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit1) <> 0 Then
             lblA2B1.Image = My.Resources.check6x6
             Legacy6B.Image = My.Resources.check6x6
         Else
             lblA2B1.Image = My.Resources.unchecked6x6
             Legacy6B.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit2) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit2) <> 0 Then
             lblA2B2.Image = My.Resources.check6x6
             Legacy2B.Image = My.Resources.check6x6
         Else
             lblA2B2.Image = My.Resources.unchecked6x6
             Legacy2B.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit3) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit3) <> 0 Then
             lblA2B3.Image = My.Resources.check6x6
             Legacy3B.Image = My.Resources.check6x6
         Else
@@ -137,33 +137,33 @@ Partial Public Class frmMain
             Legacy3B.Image = My.Resources.unchecked6x6
         End If
 
-        If (Alarm2Enable And AlEnB.ALEnBit4) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit4) <> 0 Then
             lblA2B4.Image = My.Resources.check6x6
             Legacy7B.Image = My.Resources.check6x6
         Else
             lblA2B4.Image = My.Resources.unchecked6x6
             Legacy7B.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit5) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit5) <> 0 Then
             lblA2B5.Image = My.Resources.check6x6
             Legacy8B.Image = My.Resources.check6x6
         Else
             lblA2B5.Image = My.Resources.unchecked6x6
             Legacy8B.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit6) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit6) <> 0 Then
             lblA2B6.Image = My.Resources.check6x6
         Else
             lblA2B6.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit7) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit7) <> 0 Then
             lblA2B7.Image = My.Resources.check6x6
             Legacy4B.Image = My.Resources.check6x6
         Else
             lblA2B7.Image = My.Resources.unchecked6x6
             Legacy4B.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit8) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit8) <> 0 Then
             lblA2B8.Image = My.Resources.check6x6
             Legacy5B.Image = My.Resources.check6x6
         Else
@@ -171,19 +171,19 @@ Partial Public Class frmMain
             Legacy5B.Image = My.Resources.unchecked6x6
         End If
 
-        If (Alarm2Enable And AlEnB.ALEnBit9) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit9) <> 0 Then
             lblA2B9.Image = My.Resources.check6x6
         Else
             lblA2B9.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit10) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit10) <> 0 Then
             lblA2B10.Image = My.Resources.check6x6
             Legacy9B.Image = My.Resources.check6x6
         Else
             lblA2B10.Image = My.Resources.unchecked6x6
             Legacy9B.Image = My.Resources.unchecked6x6
         End If
-        If (Alarm2Enable And AlEnB.ALEnBit11) <> 0 Then
+        If (Alarm2Enable And AlEnB.AlEnBit11) <> 0 Then
             lblA2B11.Image = My.Resources.check6x6
             Legacy10B.Image = My.Resources.check6x6
         Else

@@ -53,7 +53,7 @@ Partial Public Class frmMain
                 BuildStatus()
                 ' Bit 0 of AlarmState drives the lost communication window, which is shown or
                 ' hidden on every status reply.
-                If (AlarmState And &H1) Then
+                If (AlarmState And Alarms.AlarmLostGenLink) Then
                     frmLostGenCom.Show()
                 Else
                     frmLostGenCom.Hide()
@@ -181,7 +181,7 @@ Receive_End:
             Case 10
                 ' Bit &H10 of ChargerStatus comes from the status read in steps 7 to 9, so this
                 ' step must follow them.
-                If (ChargerStatus And &H10) Then
+                If (ChargerStatus And CStats.StatusRetry) Then
                     WaitingFlag = 1
                 Else
                     WaitingFlag = 0

@@ -148,124 +148,124 @@ Public Class frmSetupAlarms
         If Not Visible Then EnableForms() : Return
         ' Checked alarms are enabled
 
-        If (Alarm1Enable And 1) Then
+        If (Alarm1Enable And AlEnB.AlEnBit0) Then
             lblA1B0.Checked = True
         Else
             lblA1B0.Checked = False
         End If
-        If (Alarm1Enable And 2) Then
+        If (Alarm1Enable And AlEnB.AlEnBit1) Then
             lblA1B1.Checked = True
         Else
             lblA1B1.Checked = False
         End If
-        If (Alarm1Enable And 4) Then
+        If (Alarm1Enable And AlEnB.AlEnBit2) Then
             lblA1B2.Checked = True
         Else
             lblA1B2.Checked = False
         End If
-        If (Alarm1Enable And 8) Then
+        If (Alarm1Enable And AlEnB.AlEnBit3) Then
             lblA1B3.Checked = True
         Else
             lblA1B3.Checked = False
         End If
-        If (Alarm1Enable And 16) Then
+        If (Alarm1Enable And AlEnB.AlEnBit4) Then
             lblA1B4.Checked = True
         Else
             lblA1B4.Checked = False
         End If
-        If (Alarm1Enable And 32) Then
+        If (Alarm1Enable And AlEnB.AlEnBit5) Then
             lblA1B5.Checked = True
         Else
             lblA1B5.Checked = False
         End If
-        If (Alarm1Enable And 64) Then
+        If (Alarm1Enable And AlEnB.AlEnBit6) Then
             lblA1B6.Checked = True
         Else
             lblA1B6.Checked = False
         End If
-        If (Alarm1Enable And 128) Then
+        If (Alarm1Enable And AlEnB.AlEnBit7) Then
             lblA1B7.Checked = True
         Else
             lblA1B7.Checked = False
         End If
         ' Bits 8-11 of the mask come from the second byte written on save.
-        If (Alarm1Enable And 256) Then
+        If (Alarm1Enable And AlEnB.AlEnBit8) Then
             lblA1B8.Checked = True
         Else
             lblA1B8.Checked = False
         End If
-        If (Alarm1Enable And 512) Then
+        If (Alarm1Enable And AlEnB.AlEnBit9) Then
             lblA1B9.Checked = True
         Else
             lblA1B9.Checked = False
         End If
-        If (Alarm1Enable And 1024) Then
+        If (Alarm1Enable And AlEnB.AlEnBit10) Then
             lblA1B10.Checked = True
         Else
             lblA1B10.Checked = False
         End If
-        If (Alarm1Enable And 2048) Then
+        If (Alarm1Enable And AlEnB.AlEnBit11) Then
             lblA1B11.Checked = True
         Else
             lblA1B11.Checked = False
         End If
-        If (Alarm2Enable And 1) Then
+        If (Alarm2Enable And AlEnB.AlEnBit0) Then
             lblA2B0.Checked = True
         Else
             lblA2B0.Checked = False
         End If
-        If (Alarm2Enable And 2) Then
+        If (Alarm2Enable And AlEnB.AlEnBit1) Then
             lblA2B1.Checked = True
         Else
             lblA2B1.Checked = False
         End If
 
-        If (Alarm2Enable And 4) Then
+        If (Alarm2Enable And AlEnB.AlEnBit2) Then
             lblA2B2.Checked = True
         Else
             lblA2B2.Checked = False
         End If
-        If (Alarm2Enable And 8) Then
+        If (Alarm2Enable And AlEnB.AlEnBit3) Then
             lblA2B3.Checked = True
         Else
             lblA2B3.Checked = False
         End If
-        If (Alarm2Enable And 16) Then
+        If (Alarm2Enable And AlEnB.AlEnBit4) Then
             lblA2B4.Checked = True
         Else
             lblA2B4.Checked = False
         End If
-        If (Alarm2Enable And 32) Then
+        If (Alarm2Enable And AlEnB.AlEnBit5) Then
             lblA2B5.Checked = True
         Else
             lblA2B5.Checked = False
         End If
-        If (Alarm2Enable And 64) Then
+        If (Alarm2Enable And AlEnB.AlEnBit6) Then
             lblA2B6.Checked = True
         Else
             lblA2B6.Checked = False
         End If
-        If (Alarm2Enable And 128) Then
+        If (Alarm2Enable And AlEnB.AlEnBit7) Then
             lblA2B7.Checked = True
         Else
             lblA2B7.Checked = False
         End If
-        If (Alarm2Enable And 256) Then
+        If (Alarm2Enable And AlEnB.AlEnBit8) Then
             lblA2B8.Checked = True
         Else
             lblA2B8.Checked = False
         End If
-        If (Alarm2Enable And 512) Then
+        If (Alarm2Enable And AlEnB.AlEnBit9) Then
             lblA2B9.Checked = True
         Else
             lblA2B9.Checked = False
         End If
-        If (Alarm2Enable And 1024) Then
+        If (Alarm2Enable And AlEnB.AlEnBit10) Then
             lblA2B10.Checked = True
         Else
             lblA2B10.Checked = False
         End If
-        If (Alarm2Enable And 2048) Then
+        If (Alarm2Enable And AlEnB.AlEnBit11) Then
             lblA2B11.Checked = True
         Else
             lblA2B11.Checked = False

@@ -89,86 +89,86 @@ Public Class frmSetupAlarmsLegacy
     Private Sub frmSetupAlarmsLegacy_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then EnableForms() : Return
         ' CPU 1 = A1 CPU 2 = A2
-        If Alarm1Enable And &H1 Then
+        If Alarm1Enable And AlEnB.AlEnBit0 Then
             lblA1B0.Checked = True
         Else : lblA1B0.Checked = False
         End If
-        If Alarm1Enable And &H2 Then
+        If Alarm1Enable And AlEnB.AlEnBit1 Then
             lblA1B1.Checked = True
         Else : lblA1B1.Checked = False
         End If
-        If Alarm1Enable And &H4 Then
+        If Alarm1Enable And AlEnB.AlEnBit2 Then
             lblA1B2.Checked = True
         Else : lblA1B2.Checked = False
         End If
-        If Alarm1Enable And &H8 Then
+        If Alarm1Enable And AlEnB.AlEnBit3 Then
             lblA1B3.Checked = True
         Else : lblA1B3.Checked = False
         End If
-        If Alarm1Enable And &H10 Then
+        If Alarm1Enable And AlEnB.AlEnBit4 Then
             lblA1B4.Checked = True
         Else : lblA1B4.Checked = False
         End If
-        If Alarm1Enable And &H20 Then
+        If Alarm1Enable And AlEnB.AlEnBit5 Then
             lblA1B5.Checked = True
         Else : lblA1B5.Checked = False
         End If
 
-        If Alarm1Enable And &H80 Then
+        If Alarm1Enable And AlEnB.AlEnBit7 Then
             lblA1B7.Checked = True
         Else : lblA1B7.Checked = False
         End If
-        If Alarm1Enable And &H100 Then
+        If Alarm1Enable And AlEnB.AlEnBit8 Then
             lblA1B8.Checked = True
         Else : lblA1B8.Checked = False
         End If
-        If Alarm1Enable And &H400 Then
+        If Alarm1Enable And AlEnB.AlEnBit10 Then
             lblA1B10.Checked = True
         Else : lblA1B10.Checked = False
         End If
-        If Alarm1Enable And &H800 Then
+        If Alarm1Enable And AlEnB.AlEnBit11 Then
             lblA1B11.Checked = True
         Else : lblA1B11.Checked = False
         End If
 
-        If Alarm2Enable And &H1 Then
+        If Alarm2Enable And AlEnB.AlEnBit0 Then
             lblA2B0.Checked = True
         Else : lblA2B0.Checked = False
         End If
-        If Alarm2Enable And &H2 Then
+        If Alarm2Enable And AlEnB.AlEnBit1 Then
             lblA2B1.Checked = True
         Else : lblA2B1.Checked = False
         End If
-        If Alarm2Enable And &H4 Then
+        If Alarm2Enable And AlEnB.AlEnBit2 Then
             lblA2B2.Checked = True
         Else : lblA2B2.Checked = False
         End If
-        If Alarm2Enable And &H8 Then
+        If Alarm2Enable And AlEnB.AlEnBit3 Then
             lblA2B3.Checked = True
         Else : lblA2B3.Checked = False
         End If
-        If Alarm2Enable And &H10 Then
+        If Alarm2Enable And AlEnB.AlEnBit4 Then
             lblA2B4.Checked = True
         Else : lblA2B4.Checked = False
         End If
-        If Alarm2Enable And &H20 Then
+        If Alarm2Enable And AlEnB.AlEnBit5 Then
             lblA2B5.Checked = True
         Else : lblA2B5.Checked = False
         End If
 
-        If Alarm2Enable And &H80 Then
+        If Alarm2Enable And AlEnB.AlEnBit7 Then
             lblA2B7.Checked = True
         Else : lblA2B7.Checked = False
         End If
-        If Alarm2Enable And &H100 Then
+        If Alarm2Enable And AlEnB.AlEnBit8 Then
             lblA2B8.Checked = True
         Else : lblA2B8.Checked = False
         End If
-        If Alarm2Enable And &H400 Then
+        If Alarm2Enable And AlEnB.AlEnBit10 Then
             lblA2B10.Checked = True
         Else : lblA2B10.Checked = False
         End If
-        If Alarm2Enable And &H800 Then
+        If Alarm2Enable And AlEnB.AlEnBit11 Then
             lblA2B11.Checked = True
         Else : lblA2B11.Checked = False
         End If

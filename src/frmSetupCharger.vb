@@ -109,7 +109,7 @@ Public Class frmSetupCharger
 
 
         BatVolts = SetpointVoltsCharged       'Full charge setpoint
-        If (ChargerOptions And &H4) <> 0 Then  'b2 = 24 Volt batt selected
+        If (ChargerOptions And COpts.Charger24Volts) <> 0 Then  'b2 = 24 Volt batt selected
             BatScale = 1                    'set 24 volt
             opt24volt.Checked = True
             lstPercentDischarge.Items.Clear()
@@ -158,7 +158,7 @@ Public Class frmSetupCharger
 
 
         Temperature = BatteryTemperature
-        If (ChargerOptions And &H2) <> 0 Then  'b1 = celsius selected
+        If (ChargerOptions And COpts.CelciusEnable) <> 0 Then  'b1 = celsius selected
             optC.Checked = True                'set celsius else fahrenheit
             optF.Checked = False
             TempScale = 1                     'set celsius
@@ -168,7 +168,7 @@ Public Class frmSetupCharger
             TempScale = 0                     'set fahrenheit
         End If
 
-        If (ChargerOptions And &H1) <> 0 Then 'b0=1 esd enabled
+        If (ChargerOptions And COpts.ESDenable) <> 0 Then 'b0=1 esd enabled
             optESD.Checked = True
         Else
             optESD.Checked = False

@@ -54,21 +54,21 @@ Public Class frmTestCharger
         Dim resp As Integer
         ' The ESD check applies only when bit 0 of ChargerOptions is set. The checks run in this
         ' order and only the first failure is reported.
-        If (ChargerOptions And 1) Then
-            If (AlarmState And 4) Then
+        If (ChargerOptions And COpts.ESDenable) Then
+            If (AlarmState And Alarms.AlarmESDInput) Then
                 Beep()
                 resp = MsgBox("ESD detected. Remove ESD condition first.", MsgBoxStyle.OkOnly + _
                               MsgBoxStyle.Information + CType(&H40000, MsgBoxStyle), "Start Generator")
                 Exit Sub
             End If
         End If
-        If (ChargerStatus And 8) Then
+        If (ChargerStatus And CStats.StatusChargerDisabled) Then
             Beep()
             resp = MsgBox("Diagnostics shutdown detected. Remove error condition first.", MsgBoxStyle.OkOnly + _
                           MsgBoxStyle.Information + CType(&H40000, MsgBoxStyle), "Start Generator")
             Exit Sub
         End If
-        If (AlarmState And 2) Then
+        If (AlarmState And Alarms.Alarm4SWDisabled) Then
             Beep()
             resp = MsgBox("Power switch is in disable position.", MsgBoxStyle.OkOnly + _
                           MsgBoxStyle.Information + CType(&H40000, MsgBoxStyle), "Start Generator")
@@ -79,7 +79,7 @@ Public Class frmTestCharger
         If resp = 1 Then
             ' Setting bit 0 requests a start and keeps the other status bits. ChargerStatus must
             ' be within 0 to 255 for CByte.
-            FB(0) = CByte(ChargerStatus Or 1)
+            FB(0) = CByte(ChargerStatus Or CStats.StatusCharging)
             frmMain.tmrPoll.Enabled = False     ' Wait to start a new sequence
             frmMain.tmrReceive.Enabled = False
             Seq = 0
