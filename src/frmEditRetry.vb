@@ -6,7 +6,7 @@ Public Class frmEditRetry
         If cmdSave.Enabled = True Then
             Dim response As Integer
             Beep()
-            response = MsgBox("OK to cancel changes to Alarm Retry Parameters?", 262177, "Cancel...")
+            response = MsgBox("OK to cancel changes to Alarm Retry Parameters?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + 262144, "Cancel...")
             ' Cancel keeps the dialog open with the edits intact.
             If response = MsgBoxResult.Cancel Then Exit Sub
             Me.Close()
@@ -24,14 +24,14 @@ Public Class frmEditRetry
         If Val(txtRetryDelayHours.Text) > 1000000 Or Val(txtRetryDelayHours.Text) < 0 Then
             Beep()
             response = MsgBox("Enter a value between 0 and 1,000,000 hours.", _
-                262176, "Delay Value Error")
+                MsgBoxStyle.Question + 262144, "Delay Value Error")
             Exit Sub
         End If
         'Test for valid number
         If Val(txtRetryDelayMins.Text) > 59 Or Val(txtRetryDelayMins.Text) < 0 Then
             Beep()
             response = MsgBox("Enter a value between 0 and 59 minutes.", _
-                262176, "Delay Value Error")
+                MsgBoxStyle.Question + 262144, "Delay Value Error")
             Exit Sub
         End If
 
@@ -39,7 +39,7 @@ Public Class frmEditRetry
         If Val(txtRetryTimes.Text) > 255 Or Val(txtRetryTimes.Text) < 0 Then
             Beep()
             response = MsgBox("Enter a value between 0 and 255 times.", _
-                262176, "Retry Times Limit Error")
+                MsgBoxStyle.Question + 262144, "Retry Times Limit Error")
             Exit Sub
         End If
 
@@ -51,7 +51,7 @@ Public Class frmEditRetry
         If DelaySecs < 1 Then
             Beep()
             response = MsgBox("Enter a total Retry Delay valve of at least 1 minute.", _
-                262176, "Delay Value Error")
+                MsgBoxStyle.Question + 262144, "Delay Value Error")
             Exit Sub
         End If
 
@@ -71,7 +71,7 @@ Public Class frmEditRetry
         If Seq <> 60 Then
             Beep()
             response = MsgBox("Error saving Retry Delay Parameter.", _
-                262208, "Communication Error")
+                MsgBoxStyle.Information + 262144, "Communication Error")
             frmMain.tmrPoll.Enabled = True
             Exit Sub
         End If
@@ -89,7 +89,7 @@ Public Class frmEditRetry
         If Seq <> 60 Then
             Beep()
             response = MsgBox("Error saving Retry Times Limit Parameter.", _
-                262208, "Communication Error")
+                MsgBoxStyle.Information + 262144, "Communication Error")
             frmMain.tmrPoll.Enabled = True
             Exit Sub
         End If
@@ -148,7 +148,7 @@ Public Class frmEditRetry
         If Seq <> 60 Then
             Beep()
             response = MsgBox("Error retreiving Retry Times Limit...", _
-                262208, _
+                MsgBoxStyle.Information + 262144, _
                 "Communication Error")
             frmMain.tmrPoll.Enabled = True
             Me.Close()
@@ -167,7 +167,7 @@ Public Class frmEditRetry
         If Seq <> 60 Then
             Beep()
             response = MsgBox("Error retreiving Retry Delay...", _
-                262208, _
+                MsgBoxStyle.Information + 262144, _
                 "Communication Error")
             frmMain.tmrPoll.Enabled = True
             Me.Close()

@@ -106,8 +106,8 @@ Receive_End:
                     temp = " "
                     If DataStatus = 2 Then temp = "Unable to communicate with controller on SA serial port." & vbCrLf & "Check serial port connections and controller power."
                     If DataStatus = 3 Then temp = "Checksum Error"
-                    ' 262144 is the MsgBoxSetForeground flag, which keeps the box in front of
-                    ' other windows.
+                    ' 262144 is the Win32 MB_TOPMOST flag, which keeps the box in front of other
+                    ' windows.
                     If MsgBox("SA Error " & Str(DataStatus) & vbCrLf & vbCrLf & temp, vbRetryCancel + vbInformation + 262144, "SA Port Error") = vbRetry Then
                         ' Retry restarts the whole cycle at settings; the tabs stay hidden until
                         ' step 13 calls DPCOnline again.

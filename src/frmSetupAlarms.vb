@@ -5,11 +5,10 @@ Public Class frmSetupAlarms
     ''' </summary>
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Save is enabled only after a checkbox has changed, so this asks only when there are
-        ' unsaved edits. 262177 is OK/Cancel with a question icon, kept in front; 2 means Cancel,
-        ' which leaves the dialog open.
+        ' unsaved edits. Cancel leaves the dialog open.
         If cmdSave.Enabled = True Then
             Beep()
-            If MsgBox("OK to cancel changes?                   ", 262177, "Cancel...") = 2 Then
+            If MsgBox("OK to cancel changes?                   ", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + 262144, "Cancel...") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
         End If
@@ -131,8 +130,7 @@ Public Class frmSetupAlarms
         If Seq <> 60 Then
             Beep()
             Dim result As Single
-            ' 262208 is an OK box with an information icon, kept in front.
-            result = MsgBox("Error saving alarm settings.", 262208, "Calibration Error")
+            result = MsgBox("Error saving alarm settings.", MsgBoxStyle.Information + 262144, "Calibration Error")
             frmMain.tmrPoll.Enabled = True
             Exit Sub
         End If

@@ -25,9 +25,9 @@ Public Class frmSetupCharger
                 result = MsgBox("The measured battery voltage is only " & Format(BatteryVolts, "##0.00 volts! ") & vbCr _
                 & "Setting the charger to the 24 volt setting can permanently" & vbCr _
                 & "damage a 12 volt battery due to overcharging." & vbCr & vbCr _
-                & "OK to set the charger to 24 volt mode?", 48 + 1 + 262144, "Verify Battery Type")
-                ' 2 is Cancel. The dialog stays open and nothing is sent.
-                If result = 2 Then       'don't set new config
+                & "OK to set the charger to 24 volt mode?", MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel + 262144, "Verify Battery Type")
+                ' On Cancel the dialog stays open and nothing is sent.
+                If result = MsgBoxResult.Cancel Then       'don't set new config
                     Exit Sub
                 End If
             End If
@@ -38,8 +38,8 @@ Public Class frmSetupCharger
                 result = MsgBox("The measured battery voltage is " & Format(BatteryVolts, "##0.00 volts! ") & vbCr _
                 & "Setting the charger to the 12 volt setting can permanently" & vbCr _
                 & "damage a 24 volt battery due to undercharging." & vbCr & vbCr _
-                & "OK to set the charger to 12 volt mode?", 48 + 1 + 262144, "Verify Battery Type")
-                If result = 2 Then       'don't set new config
+                & "OK to set the charger to 12 volt mode?", MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel + 262144, "Verify Battery Type")
+                If result = MsgBoxResult.Cancel Then       'don't set new config
                     Exit Sub
                 End If
             End If
@@ -69,7 +69,7 @@ Public Class frmSetupCharger
         ' including the 0 set above, is reported as a failure and the form stays open.
         If Seq <> 60 Then
             Beep()
-            result = MsgBox("Error saving new configuration.", 64 + 0 + 262144, "Save Error")
+            result = MsgBox("Error saving new configuration.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly + 262144, "Save Error")
             frmMain.tmrPoll.Enabled = True
             Exit Sub
         End If
@@ -86,9 +86,9 @@ Public Class frmSetupCharger
         If cmdSave.Enabled = True Then          'changes
             Beep()
             Dim result As Integer = MsgBox("OK to cancel changes to charger settings?", _
-            1 + 32 + 262144, "Cancel...") 'Display messagebox. 
-            ' 2 is Cancel, which keeps the unsaved changes on screen.
-            If result = 2 Then Exit Sub
+            MsgBoxStyle.OkCancel + MsgBoxStyle.Question + 262144, "Cancel...") 'Display messagebox. 
+            ' Cancel keeps the unsaved changes on screen.
+            If result = MsgBoxResult.Cancel Then Exit Sub
         End If
         Me.Hide()
 

@@ -76,7 +76,7 @@ Public Class frmTestCharger
         End If
         resp = MsgBox("OK to START the generator?", MsgBoxStyle.OkCancel + _
                       MsgBoxStyle.Question + CType(&H40000, MsgBoxStyle), "Start Generator")
-        If resp = 1 Then
+        If resp = MsgBoxResult.Ok Then
             ' Setting bit 0 requests a start and keeps the other status bits. ChargerStatus must
             ' be within 0 to 255 for CByte.
             FB(0) = CByte(ChargerStatus Or CStats.StatusCharging)
