@@ -218,14 +218,14 @@ Module DPC
 
     End Sub
     Public Sub UnPackRetryStatus()
-        Friends.FullNoRPM_RetryCount = RecvBuffer(2)
+        FullNoRPM_RetryCount = RecvBuffer(2)
 
         FB(0) = RecvBuffer(3)
         FB(1) = RecvBuffer(4)
         FB(2) = RecvBuffer(5)
         FB(3) = RecvBuffer(6)
         ' The Long result is stored in a Single.
-        FullNoRPM_RetryLimit = (BytesToLong())
+        FullNoRPM_RetryLimit = BytesToLong()
 
         FB(0) = RecvBuffer(7)
         FB(1) = RecvBuffer(8)

@@ -15,7 +15,7 @@ Public Class frmCalBattery
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim tmp As Single
         ' Volts are sent as millivolts, so 12.6 becomes 12600.
-        tmp = CType(Val(txtMeasured.Text) * 1000, Single)
+        tmp = Val(txtMeasured.Text) * 1000
         frmMain.tmrPoll.Enabled = False
         frmMain.tmrReceive.Enabled = False
         Seq = 0                                     'command worked OK?

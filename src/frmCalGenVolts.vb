@@ -16,7 +16,7 @@ Public Class frmCalGenVolts
         Dim tmp As Single
         ' Volts are sent as millivolts, so 12.5 becomes 12500. Text that Val cannot read gives 0,
         ' which the range check rejects.
-        tmp = CType(Val(txtMeasured.Text) * 1000, Single)
+        tmp = Val(txtMeasured.Text) * 1000
         If tmp < 10000 Or tmp > 30000 Then
             MsgBox("The generator voltage must be between 10 and 30 volts before calibration.", vbOKOnly + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground, "Calibration Value Error")
             Exit Sub

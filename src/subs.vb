@@ -475,15 +475,13 @@ Module subs
         Dim N2 As Long
         Dim N3 As Long
         Dim N4 As Long
-        Dim NFin As Long
 
-        N1 = CLng(FB(0))
-        N2 = CLng(FB(1))
-        N3 = CLng(FB(2))
-        N4 = CLng(FB(3))
+        N1 = FB(0)
+        N2 = FB(1)
+        N3 = FB(2)
+        N4 = FB(3)
 
-        NFin = (N4 * CLng(16777216)) + (N3 * CLng(65536)) + (N2 * CLng(256)) + N1
-        Return NFin
+        Return (N4 * 16777216) + (N3 * 65536) + (N2 * 256) + N1
 
     End Function
 
@@ -502,17 +500,17 @@ Module subs
         BLo = 0 : BL = 0 : BH = 0 : BHi = 0
 
         If LON >= 16777216 Then
-            BHi = CType(Int(LON / 16777216), Long)
+            BHi = Int(LON / 16777216)
             LON = LON - (BHi * 16777216)
         End If
         If LON >= 65536 Then
-            BH = CType(Int(LON / 65536), Long)
+            BH = Int(LON / 65536)
             LON = LON - (BH * 65536)
         End If
         If LON >= 256 Then
-            BL = CType(Int(LON / 256), Long)
+            BL = Int(LON / 256)
         End If
-        BLo = CType(LON - (BL * 256), Long)
+        BLo = LON - (BL * 256)
 
         FB(0) = BLo
         FB(1) = BL
@@ -555,9 +553,9 @@ Module subs
         ' 128 itself. The value is 2^(FB(0)-127) times the 24-bit mantissa over 2^23; for example,
         ' 128,160,0,0 gives -2 x 1.25 = -2.5.
         If Bytes(1) > 127 Then
-            Sng = -1 * (Math.Pow(2, (Bytes(0) - 127))) * (Bytes(1) * CLng(65536) + (Bytes(2) * CLng(256)) + Bytes(3)) / CLng(8388608)
+            Sng = -1 * (Math.Pow(2, (Bytes(0) - 127))) * (Bytes(1) * 65536 + (Bytes(2) * 256) + Bytes(3)) / 8388608
         Else
-            Sng = (Math.Pow(2, (Bytes(0) - 127))) * ((Bytes(1) + CLng(128)) * CLng(65536) + (Bytes(2) * CLng(256)) + Bytes(3)) / CLng(8388608)
+            Sng = (Math.Pow(2, (Bytes(0) - 127))) * ((Bytes(1) + 128) * 65536 + (Bytes(2) * 256) + Bytes(3)) / 8388608
         End If
 
 
@@ -590,20 +588,20 @@ Module subs
                 FL = -FL
                 sign = 128
             End If
-            bptr1 = CType(Int(Math.Log(FL) / Math.Log(2)), Single)
+            bptr1 = Int(Math.Log(FL) / Math.Log(2))
             fraction = FL / (Math.Pow(2, bptr1))
 
-            fraction = fraction - CLng(1)
+            fraction = fraction - 1
 
             fraction = (fraction * 128) + sign
-            bptr2 = (Int((fraction)))
-            fraction = (fraction - (bptr2)) * 256
+            bptr2 = Int(fraction)
+            fraction = (fraction - bptr2) * 256
             bptr3 = Int(fraction)
-            fraction = (fraction - (bptr3)) * 256
+            fraction = (fraction - bptr3) * 256
             bptr4 = Int(fraction)
             ' The biased exponent must land in 0..255, or assigning it to FB throws
             ' OverflowException.
-            bptr1 = bptr1 + CLng(127)
+            bptr1 = bptr1 + 127
         End If
         FB(0) = bptr1
         FB(1) = bptr2
