@@ -76,7 +76,7 @@ Module Friends
     Friend TagName As String, ControllerType As String, HardRev As Integer, SoftRev As Integer, CalDate As String
     Friend GenType As String, GenHardRev As Integer, GenSoftRev As Integer, GenMode As Byte, dp As Byte, nm As Byte
 #End Region
-    ' Bit masks of the settings and status packets (shared/protocol.md, "Bits").
+    ' Bit masks of the settings and status packets.
     Friend Enum COpts
         ESDenable = &H1
         CelciusEnable = &H2

@@ -1,5 +1,5 @@
 ' STAND-IN for the DB battery charger controller, a device that cannot be had here. It answers
-' every command of shared/protocol.md on its end of a pty, building each answer from the state it
+' every command the program sends, on its end of a pty, building each answer from the state it
 ' keeps: the ID, the settings and clock, the readings, the float table by address, the retry
 ' status and the event log. Each write changes that state so that the program reads it back, and
 ' each write whose event code the program names is logged with the controller's clock. Every

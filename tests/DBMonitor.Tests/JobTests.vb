@@ -1,8 +1,8 @@
 Imports System.IO
 
 ''' <summary>
-''' One test for each job in shared/jobs.md, through the program's own forms with the controller
-''' stand-in behind a pty, named after the job's number and name.
+''' One test for each job the program does, through the program's own forms with the controller
+''' stand-in behind a pty.
 ''' </summary>
 Public Class JobTests
 
